@@ -1,0 +1,57 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuChange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuErrorCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuManual As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWebPage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblCurrentCommand As System.Windows.Forms.Label
+    Friend WithEvents lblBytesUsed As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents lblConnected As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents lblCurrentFile As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents cmdSendAccel As System.Windows.Forms.Button
+    Friend WithEvents cmdSendPosition As System.Windows.Forms.Button
+    Friend WithEvents cmdSendBase As System.Windows.Forms.Button
+    Friend WithEvents cmdSendMax As System.Windows.Forms.Button
+    Friend WithEvents cmdSendJog As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents optMotorCurrentOff As System.Windows.Forms.RadioButton
+    Friend WithEvents optMotorCurrentOn As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents optCCW As System.Windows.Forms.RadioButton
+    Friend WithEvents optCW As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmdVerifyParameters As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents lblEncoderPosition1 As System.Windows.Forms.Label
+    Friend WithEvents lblPosition As System.Windows.Forms.Label
+    Friend WithEvents lblMotorCurrent As System.Windows.Forms.Label
+    Friend WithEvents lblDirection As System.Windows.Forms.Label
+    Friend WithEvents lblJogSpeed As System.Windows.Forms.Label
+    Friend WithEvents lblMaxSpeed As System.Windows.Forms.Label
+    Friend WithEvents lblBaseSpeed As System.Windows.Forms.Label
+    Friend WithEvents lblAcceleration As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtAbsolutePosition As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendRelative As System.Windows.Forms.TextBox
+    Friend WithEvents cmdStopHard As System.Windows.Forms.Button
+    Friend WithEvents cmdStopSoft As System.Windows.Forms.Button
+    Friend WithEvents cmdSlew As System.Windows.Forms.Button
+    Friend WithEvents cmdAbsolutePosition As System.Windows.Forms.Button
+    Friend WithEvents cmdSendRelative As System.Windows.Forms.Button
+    Friend WithEvents cmdHomeType0 As System.Windows.Forms.Button
+    Friend WithEvents cmdHomeType1 As System.Windows.Forms.Button
+    Friend WithEvents txtSendPosition As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendJog As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendMax As System.Windows.Forms.TextBox
+    Friend WithEvents txtSendBase As System.Windows.Forms.TextBox
+End Class
