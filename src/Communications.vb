@@ -2,12 +2,12 @@ Module Communications
 
     Public Function ReceiveAscii() As String
         Dim i As Int16, lastoutput As Int16, ReceiveDelayTimer As Single
-        ReceiveDelayTimer = Timer
+        ReceiveDelayTimer = DateAndTime.Timer
         ' Waits up to 0.5 sec for the first byte and keeps the UI responsive meanwhile. On timeout
         ' it returns "" and sets ErrorMessage, so callers must check for an empty reply.
         While frmMain.SerialPort1.BytesToRead = 0
             System.Windows.Forms.Application.DoEvents()
-            If Timer - ReceiveDelayTimer > 0.5 Then GoTo TimeOut
+            If DateAndTime.Timer - ReceiveDelayTimer > 0.5 Then GoTo TimeOut
         End While
 
         i = 0

@@ -65,7 +65,7 @@ Partial Public Class frmMain
         Next f
     End Sub
 
-    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ErrorCode As Short
 
         ' The splash has no OK button while the databases load and the port opens. It is hidden
@@ -112,7 +112,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub FrmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FrmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Response As Short
         ' Closing always continues. Choosing No discards the changes.
         If SMC_COMM.NeedToSave = True Then
@@ -124,7 +124,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub FrmMain_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub FrmMain_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         'Write startup screen flag
         SMC_COMM.dsConfig.Tables("Config").Rows(5).Item(2) = "1"
         ' The builder is never read, but creating it attaches it to daConfig. Update needs it to
