@@ -31,7 +31,25 @@ Module SMC_COMM
     Public Const MemorySize As Short = 2046&
     Public Change, NeedToSave As Boolean
 
-    Public Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+    ''' <summary>
+    ''' Opens a file or web address with the system's opener. As with the Windows call of this
+    ''' name, a value above 32 means it worked and a value below 32 that it did not.
+    ''' </summary>
+    Public Function ShellExecute(ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+        Try
+            ' Mono starts no opener for a document or an address itself, so on Unix the
+            ' desktop's opener, xdg-open, is called by name, with the path's backslashes read
+            ' as slashes.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                System.Diagnostics.Process.Start("xdg-open", """" & Replace(lpFile, "\", "/") & """")
+            Else
+                System.Diagnostics.Process.Start(lpFile)
+            End If
+            Return 42
+        Catch
+            Return 2
+        End Try
+    End Function
 
     ''' <summary>
     ''' Loads the settings, decides whether to reset temp.accdb, then loads the working program into
