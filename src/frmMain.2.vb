@@ -321,7 +321,7 @@ Err_Renamed:
             SMC_COMM.conProgram.Open()
 
             'Copy data from data grid view into Database
-            For Index = 0 To dgView.Rows.Count - 2 Step 1
+            For Index = 0 To dgView.Rows.Count - 1 Step 1
                 'Set up the SQL statement to insert data into a database
                 SMC_COMM.SQL = "INSERT INTO Main VALUES (?, ?, ?, ?, ?)"
 
@@ -395,6 +395,10 @@ Err_Renamed:
         ' This runs on every page. The menus are enabled again only after the loop finishes all
         ' remaining rows.
         MouseHourglass()
+
+        ' Mono draws printed text in points (1/72 inch), not hundredths of an inch, and keeps one
+        ' Graphics for all pages; set (not add) the scale back to hundredths on every page.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.Transform = New Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
 
         PrintLeft = e.MarginBounds.Left
         PrintTop = e.MarginBounds.Top

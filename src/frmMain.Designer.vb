@@ -2492,6 +2492,7 @@ Partial Class frmMain
         '
         'dgView
         '
+        Me.dgView.AllowUserToAddRows = False
         Me.dgView.AllowUserToResizeColumns = False
         Me.dgView.AllowUserToResizeRows = False
         Me.dgView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -1,0 +1,98 @@
+Imports System.Threading
+Imports WindowsApplication1.My
+
+''' <summary>
+''' Starts the program once, as its own start does, on a thread of its own. The forms' default
+''' instances belong to that thread, so the tests run their steps there.
+''' </summary>
+Module Ui
+    Private Main As Form
+
+    Public ReadOnly Property Folder() As String
+        Get
+            Return MyProject.Application.Info.DirectoryPath
+        End Get
+    End Property
+
+    Public Sub Start()
+        If Main IsNot Nothing Then Exit Sub
+        ' Each run starts from the data files as shipped.
+        For Each Name As String In New String() {"config.smc", "blank.smc"}
+            IO.File.Copy(IO.Path.Combine(Folder, "../../../../src", Name), IO.Path.Combine(Folder, Name), True)
+        Next
+        Dim Program As New Thread(Sub() MyProject.Application.Run(New String() {}))
+        Program.SetApartmentState(ApartmentState.STA)
+        Program.IsBackground = True
+        Program.Start()
+        Main = WaitForForm(Function(f) f.Name = "frmMain" AndAlso f.Visible)
+    End Sub
+
+    ''' <summary>Runs a step on the program's thread and waits for it.</summary>
+    Public Sub Run(ByVal Steps As Action)
+        Start()
+        Main.Invoke(Steps)
+    End Sub
+
+    ''' <summary>Starts a step that opens a dialog, without waiting for it.</summary>
+    Public Function Post(ByVal Steps As Action) As IAsyncResult
+        Start()
+        Return Main.BeginInvoke(Steps)
+    End Function
+
+    ''' <summary>Answers the dialog that the posted step opened, then waits for the step.</summary>
+    Public Sub Finish(ByVal Posted As IAsyncResult, ByVal Button As String, Optional ByVal Text As String = Nothing)
+        Answer(Button, Text)
+        Finish(Posted)
+    End Sub
+
+    Public Sub Finish(ByVal Posted As IAsyncResult)
+        If Not Posted.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException()
+        Main.EndInvoke(Posted)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the dialog that shows a button with this caption, as a user would: types the text,
+    ''' if one is given, into its first combo or text box, then presses the button. Returns the
+    ''' texts of the dialog's labels.
+    ''' </summary>
+    Public Function Answer(ByVal Button As String, Optional ByVal Text As String = Nothing) As String
+        Dim Dialog As Form = WaitForForm(Function(f) f IsNot Main AndAlso f.Visible AndAlso Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = Button) IsNot Nothing)
+        Dim Shown As String = ""
+        Dialog.Invoke(Sub()
+                          For Each Label As Label In Controls(Of Label)(Dialog)
+                              Shown &= Label.Text & vbLf
+                          Next
+                          If Text IsNot Nothing Then
+                              Dim Box As Control = Find(Of ComboBox)(Dialog, Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                              If Box Is Nothing Then Box = Find(Of TextBox)(Dialog, Function(c) True)
+                              Box.Text = Text
+                          End If
+                          Find(Of Button)(Dialog, Function(b) b.Text.Replace("&", "") = Button).PerformClick()
+                      End Sub)
+        Return Shown
+    End Function
+
+    Private Function WaitForForm(ByVal Fits As Func(Of Form, Boolean)) As Form
+        Dim Deadline As Date = Now.AddSeconds(30)
+        Do
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                If Fits(f) Then Return f
+            Next
+            If Now > Deadline Then Throw New TimeoutException("No such window")
+            Thread.Sleep(100)
+        Loop
+    End Function
+
+    Private Function Controls(Of T As Control)(ByVal Parent As Control) As List(Of T)
+        Dim Found As New List(Of T)
+        For Each c As Control In Parent.Controls
+            If TypeOf c Is T Then Found.Add(DirectCast(c, T))
+            Found.AddRange(Controls(Of T)(c))
+        Next
+        Return Found
+    End Function
+
+    Private Function Find(Of T As Control)(ByVal Parent As Control, ByVal Fits As Func(Of T, Boolean)) As T
+        Return Controls(Of T)(Parent).FirstOrDefault(Fits)
+    End Function
+End Module
