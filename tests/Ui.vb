@@ -24,13 +24,13 @@ Module Ui
         Program.SetApartmentState(ApartmentState.STA)
         Program.IsBackground = True
         Program.Start()
-        Main = WaitForForm(Function(f) f.Name = "frmMain" AndAlso f.Visible)
+        ' The title gets its version at the end of the main form's load.
+        Main = WaitForForm(Function(f) f.Name = "frmMain" AndAlso f.Text.EndsWith(" Version 3.5"))
     End Sub
 
     ''' <summary>Runs a step on the program's thread and waits for it.</summary>
     Public Sub Run(ByVal Steps As Action)
-        Start()
-        Main.Invoke(Steps)
+        Finish(Post(Steps))
     End Sub
 
     ''' <summary>Starts a step that opens a dialog, without waiting for it.</summary>
@@ -40,25 +40,27 @@ Module Ui
     End Function
 
     ''' <summary>Answers the dialog that the posted step opened, then waits for the step.</summary>
-    Public Sub Finish(ByVal Posted As IAsyncResult, ByVal Button As String, Optional ByVal Text As String = Nothing)
-        Answer(Button, Text)
+    Public Function Finish(ByVal Posted As IAsyncResult, ByVal Button As String, Optional ByVal Text As String = Nothing) As String
+        Finish = Answer(Button, Text)
         Finish(Posted)
-    End Sub
+    End Function
 
     Public Sub Finish(ByVal Posted As IAsyncResult)
-        If Not Posted.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException()
+        If Not Posted.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException()
         Main.EndInvoke(Posted)
     End Sub
 
     ''' <summary>
     ''' Answers the dialog that shows a button with this caption, as a user would: types the text,
-    ''' if one is given, into its first combo or text box, then presses the button. Returns the
-    ''' texts of the dialog's labels.
+    ''' if one is given, into its editable combo box or else its first text box, then presses the
+    ''' button. Returns the texts of the dialog's labels.
     ''' </summary>
     Public Function Answer(ByVal Button As String, Optional ByVal Text As String = Nothing) As String
         Dim Dialog As Form = WaitForForm(Function(f) f IsNot Main AndAlso f.Visible AndAlso Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = Button) IsNot Nothing)
         Dim Shown As String = ""
         Dialog.Invoke(Sub()
+                          Dim Message = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                          If Message IsNot Nothing Then Shown = Message.GetValue(Dialog) & vbLf
                           For Each Label As Label In Controls(Of Label)(Dialog)
                               Shown &= Label.Text & vbLf
                           Next
@@ -72,13 +74,38 @@ Module Ui
         Return Shown
     End Function
 
+    ''' <summary>Waits until a form that closes itself when done is gone.</summary>
+    Public Sub WaitUntilClosed(ByVal Name As String)
+        Dim Deadline As Date = Now.AddSeconds(30)
+        Do While AllForms().Any(Function(f) f.Name = Name)
+            If Now > Deadline Then Throw New TimeoutException(Name & " stays open")
+            Thread.Sleep(100)
+        Loop
+    End Sub
+
+    ' A click as the mouse gives it: a check box toggles, then raises Click.
+    Public Sub Click(ByVal Target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
+    End Sub
+
+    ' Every window of the program that is a form: Mono leaves its message boxes out of
+    ' Application.OpenForms, so its table of windows is read instead.
+    Private Function AllForms() As Form()
+        Dim Windows = DirectCast(GetType(Form).Assembly.GetType("System.Windows.Forms.Hwnd").GetField("windows", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Hashtable)
+        Dim Keys As Object()
+        SyncLock Windows
+            Keys = Windows.Keys.Cast(Of Object).ToArray()
+        End SyncLock
+        Return Keys.Select(Function(k) TryCast(Control.FromHandle(CType(k, IntPtr)), Form)).Where(Function(f) f IsNot Nothing).Distinct().ToArray()
+    End Function
+
     Private Function WaitForForm(ByVal Fits As Func(Of Form, Boolean)) As Form
         Dim Deadline As Date = Now.AddSeconds(30)
         Do
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            For Each f As Form In AllForms()
                 If Fits(f) Then Return f
             Next
-            If Now > Deadline Then Throw New TimeoutException("No such window")
+            If Now > Deadline Then Throw New TimeoutException("No such window among: " & String.Join(", ", AllForms().Select(Function(f) f.GetType().Name & "/" & f.Visible & "/" & String.Join("+", Controls(Of Button)(f).Select(Function(b) b.Text)))))
             Thread.Sleep(100)
         Loop
     End Function

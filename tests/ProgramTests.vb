@@ -1,0 +1,44 @@
+Imports WindowsApplication1.My
+
+''' <summary>Sends programs to the controller stand-in and reads them back.</summary>
+Public Class ProgramTests
+
+    ''' <summary>Writes a program with a label, a loop and a jump to it, and sends it.</summary>
+    Private Shared Sub SendProgram()
+        DeviceTests.Connect()
+        Ui.Run(Sub()
+                   SMC_COMM.NeedToSave = False
+                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   For Each Command As String In {"A2500", "LSTART", "N400" & vbCr & "@1G", "O1=1", "<START_3", "XSTART", "Q"}
+                       SMC_COMM.Add_Command(Command, "")
+                   Next
+                   SMC_COMM.UpdateAddress()
+                   MyProject.Forms.frmMain.cmdSend.PerformClick()
+               End Sub)
+        Ui.WaitUntilClosed("frmSend")
+    End Sub
+
+    <Fact>
+    Public Sub ViewListsTheProgramSent()
+        SendProgram()
+        Ui.Run(Sub()
+                   MyProject.Forms.frmMain.cmdView.PerformClick()
+                   ' Labels stay in the editor; jumps go out with the label's byte address.
+                   Assert.Equal({"A2500", "N400", "G", "O1=1", "<5_3", "X5", "Q"}, Split(MyProject.Forms.frmView.txtProgram.Text, vbCrLf))
+                   MyProject.Forms.frmView.cmdClose.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UploadGivesBackTheProgramSent()
+        SendProgram()
+        Ui.Run(Sub()
+                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   MyProject.Forms.frmMain.cmdUpload.PerformClick()
+                   SMC_COMM.NeedToSave = False
+                   Dim Rows = SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow)
+                   Assert.Equal({"A2500", "L5", "N400" & vbCr & "@1G", "O1=1", "<5_3", "X5", "Q"}, Rows.Select(Function(r) CStr(r(2))))
+                   Assert.Equal({0L, 5L, 5L, 12L, 15L, 20L, 24L}, Rows.Select(Function(r) CLng(r(1))))
+               End Sub)
+    End Sub
+End Class

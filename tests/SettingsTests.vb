@@ -1,0 +1,40 @@
+Imports Mono.Data.Sqlite
+Imports WindowsApplication1.My
+
+Public Class SettingsTests
+
+    Private Shared Function StoredSetting(ByVal Row As Integer) As String
+        Using Connection As New SqliteConnection("Data Source=" & IO.Path.Combine(Ui.Folder, "config.smc"))
+            Connection.Open()
+            Return CStr(New SqliteCommand("SELECT Value FROM tblMain WHERE ID = " & (Row + 1), Connection).ExecuteScalar())
+        End Using
+    End Function
+
+    Private Shared Sub ChoosePort(ByVal Port As String, ByVal Baud As String, ByVal Button As String)
+        Ui.Run(Sub()
+                   MyProject.Forms.frmMain.mnuCommSettings.PerformClick()
+                   MyProject.Forms.frmCommSelect.cboComport.Text = Port
+                   MyProject.Forms.frmCommSelect.cboBaudRate.SelectedItem = Baud
+                   If Button = "OK" Then MyProject.Forms.frmCommSelect.cmdOK.PerformClick() Else MyProject.Forms.frmCommSelect.cmdCancel.PerformClick()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ComPortSettingsAreSavedAndUsedByConnect()
+        DeviceTests.Connect()
+        ChoosePort("/tmp/no-such-port", "9600", "Cancel")
+        Assert.Equal("/tmp/ttySMC60", StoredSetting(0))
+
+        ChoosePort("/tmp/no-such-port", "9600", "OK")
+        Assert.Equal("/tmp/no-such-port", StoredSetting(0))
+        Assert.Equal("9600", StoredSetting(1))
+        Dim Posted = Ui.Post(Sub() MyProject.Forms.frmMain.cmdConnect.PerformClick())
+        Assert.Contains("Error Opening /tmp/no-such-port", Ui.Answer("OK"))
+        Assert.Contains("The unit did not CONNECT.", Ui.Finish(Posted, "OK"))
+        Ui.Run(Sub() Assert.Equal("The Unit is NOT Connected", MyProject.Forms.frmMain.lblConnected.Text))
+
+        ChoosePort("/tmp/ttySMC60", "38400", "OK")
+        DeviceTests.Connect()
+        Ui.Run(Sub() Assert.Equal("The Unit is Connected", MyProject.Forms.frmMain.lblConnected.Text))
+    End Sub
+End Class
