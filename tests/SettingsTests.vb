@@ -3,10 +3,13 @@ Imports WindowsApplication1.My
 
 Public Class SettingsTests
 
-    Private Shared Function StoredSetting(ByVal Row As Integer) As String
-        Using Connection As New SqliteConnection("Data Source=" & IO.Path.Combine(Ui.Folder, "config.smc"))
+    ''' <summary>Reads config row Row, column 2, from the file itself.</summary>
+    Friend Shared Function StoredSetting(ByVal Row As Integer, Optional ByVal Folder As String = Nothing) As String
+        Using Connection As New SqliteConnection("Data Source=" & IO.Path.Combine(If(Folder, Ui.Folder), "config.smc"))
             Connection.Open()
-            Return CStr(New SqliteCommand("SELECT Value FROM tblMain WHERE ID = " & (Row + 1), Connection).ExecuteScalar())
+            Dim Query As New SqliteCommand("SELECT Value FROM tblMain WHERE ID = @id", Connection)
+            Query.Parameters.AddWithValue("@id", Row + 1)
+            Return CStr(Query.ExecuteScalar())
         End Using
     End Function
 
