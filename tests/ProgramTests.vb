@@ -41,4 +41,32 @@ Public Class ProgramTests
                    Assert.Equal({0L, 5L, 5L, 12L, 15L, 20L, 24L}, Rows.Select(Function(r) CLng(r(1))))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AProgramOverTheMemorySizeIsNotSent()
+        DeviceTests.Connect()
+        ' 410 five-byte commands take 2050 bytes, 4 more than the unit holds.
+        Dim Posted = Ui.Post(Sub()
+                                 SMC_COMM.NeedToSave = False
+                                 MyProject.Forms.frmMain.cmdNew.PerformClick()
+                                 For Row As Integer = 1 To 410
+                                     SMC_COMM.Add_Command("A1000", "")
+                                 Next
+                                 SMC_COMM.UpdateAddress()
+                             End Sub)
+        Assert.Contains("Warning: Program size exceeds avaialable memory.", Ui.Finish(Posted, "OK"))
+        Ui.Run(Sub() Assert.Equal("Memory: 2050 of 2046 bytes used.", MyProject.Forms.frmMain.lblBytesUsed.Text))
+        Assert.Contains("The program cannot be sent", Ui.Finish(Ui.Post(Sub() MyProject.Forms.frmMain.cmdSend.PerformClick()), "OK"))
+
+        ' A program of exactly the memory size still goes.
+        Ui.Run(Sub()
+                   SMC_COMM.dsProgram.Tables("Program").Rows.RemoveAt(0)
+                   SMC_COMM.dsProgram.Tables("Program").Rows.RemoveAt(0)
+                   SMC_COMM.Add_Command("H1", "")
+                   SMC_COMM.Add_Command("T1", "")
+                   SMC_COMM.UpdateAddress()
+                   Assert.Equal("Memory: 2046 of 2046 bytes used.", MyProject.Forms.frmMain.lblBytesUsed.Text)
+                   Assert.True(SMC_COMM.CodeOKToSend)
+               End Sub)
+    End Sub
 End Class
