@@ -51,12 +51,13 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' Answers the dialog that shows a button with this caption, as a user would: types the text,
+    ''' Answers the modal dialog that shows a button with this caption, as a user would: types the text,
     ''' if one is given, into its editable combo box or else its first text box, then presses the
     ''' button. Returns the texts of the dialog's labels.
     ''' </summary>
     Public Function Answer(ByVal Button As String, Optional ByVal Text As String = Nothing) As String
-        Dim Dialog As Form = WaitForForm(Function(f) f IsNot Main AndAlso f.Visible AndAlso Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = Button) IsNot Nothing)
+        ' Only modal ones: a form that shows a message box from its Load is visible, with its own OK.
+        Dim Dialog As Form = WaitForForm(Function(f) f IsNot Main AndAlso f.Visible AndAlso f.Modal AndAlso Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = Button) IsNot Nothing)
         Dim Shown As String = ""
         Dialog.Invoke(Sub()
                           Dim Message = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -71,6 +72,12 @@ Module Ui
                           End If
                           Find(Of Button)(Dialog, Function(b) b.Text.Replace("&", "") = Button).PerformClick()
                       End Sub)
+        ' It closes once its modal loop sees the answer: until then it could be taken for the next one.
+        Dim Deadline As Date = Now.AddSeconds(30)
+        Do While Dialog.Visible AndAlso Not Dialog.IsDisposed
+            If Now > Deadline Then Throw New TimeoutException("The dialog stays open")
+            Thread.Sleep(50)
+        Loop
         Return Shown
     End Function
 

@@ -9,7 +9,8 @@ dotnet build "$ROOT/tests/Tests.vbproj" -nologo -v q
 RUNNER="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd "$ROOT/tests/bin/Debug/net48"
 status=0
-PATH="$ROOT/stubs/opener:$PATH" MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" \
+# A dialog that a failed test leaves open keeps Mono from exiting: the run ends after 15 minutes.
+PATH="$ROOT/stubs/opener:$PATH" MONO_IOMAP=all timeout -k 10 900 xvfb-run -a -s "-screen 0 1280x1024x24" \
     env LD_PRELOAD=/tmp/ptyserial.so mono "$RUNNER" Tests.dll -parallel none -noshadow || status=$?
 bash "$ROOT/stubs/device.sh" stop > /dev/null
 exit $status
