@@ -6,15 +6,6 @@ Imports System.Diagnostics
 ''' </summary>
 Public Class CloseTests
 
-    Private Shared Function Run(ByVal Program As String, ByVal Arguments As String, ByVal Display As String) As String
-        Dim Info As New ProcessStartInfo(Program, Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Info.EnvironmentVariables("DISPLAY") = Display
-        Using Started As Process = Process.Start(Info)
-            Run = Started.StandardOutput.ReadToEnd()
-            Started.WaitForExit()
-        End Using
-    End Function
-
     <Fact>
     Public Sub ExitWritesTheCleanShutdownFlag()
         Dim Copy As String = IO.Path.Combine(IO.Path.GetTempPath(), "close-" & Guid.NewGuid().ToString("N"))
@@ -44,16 +35,16 @@ Public Class CloseTests
             Dim Deadline As Date = Now.AddSeconds(60)
             Do While Window = "" AndAlso Now < Deadline
                 Threading.Thread.Sleep(500)
-                Window = Run("xdotool", "search --name ""Version 3.5""", Display).Trim()
+                Window = Ui.Output("xdotool", "search --name ""Version 3.5""", Display).Trim()
             Loop
             Assert.NotEqual("", Window)
             Assert.Equal("0", SettingsTests.StoredSetting(5, Copy))
 
             ' Exit is the first button of the top row, at 12, 29 and 50 by 54 in the window.
-            Dim Geometry = Run("xdotool", "getwindowgeometry --shell " & Window, Display)
+            Dim Geometry = Ui.Output("xdotool", "getwindowgeometry --shell " & Window, Display)
             Dim X As Integer = CInt(Geometry.Split({vbLf}, StringSplitOptions.None).First(Function(l) l.StartsWith("X=")).Substring(2))
             Dim Y As Integer = CInt(Geometry.Split({vbLf}, StringSplitOptions.None).First(Function(l) l.StartsWith("Y=")).Substring(2))
-            Run("xdotool", "mousemove " & (X + 37) & " " & (Y + 56) & " click 1", Display)
+            Ui.Output("xdotool", "mousemove " & (X + 37) & " " & (Y + 56) & " click 1", Display)
             Assert.True(Program.WaitForExit(20000))
             Assert.Equal("1", SettingsTests.StoredSetting(5, Copy))
         Finally

@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports WindowsApplication1.My
 
 ''' <summary>Prints to the cups-pdf printer that stubs/printer.sh sets up; pages land in /tmp/cups-pdf.</summary>
@@ -6,11 +5,7 @@ Public Class PrintTests
     Const Pages As String = "/tmp/cups-pdf"
 
     Private Shared Function PdfText(ByVal File As String) As String
-        Dim Info As New ProcessStartInfo("pdftotext", "-layout """ & File & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using Started As Process = Process.Start(Info)
-            PdfText = Started.StandardOutput.ReadToEnd()
-            Started.WaitForExit()
-        End Using
+        Return Ui.Output("pdftotext", "-layout """ & File & """ -")
     End Function
 
     <Fact>

@@ -56,8 +56,9 @@ Module Ui
     ''' button. Returns the texts of the dialog's labels.
     ''' </summary>
     Public Function Answer(ByVal Button As String, Optional ByVal Text As String = Nothing) As String
+        Dim Caption As Func(Of Button, Boolean) = Function(b) b.Text.Replace("&", "") = Button
         ' Only modal ones: a form that shows a message box from its Load is visible, with its own OK.
-        Dim Dialog As Form = WaitForForm(Function(f) f IsNot Main AndAlso f.Visible AndAlso f.Modal AndAlso Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = Button) IsNot Nothing)
+        Dim Dialog As Form = WaitForForm(Function(f) f IsNot Main AndAlso f.Visible AndAlso f.Modal AndAlso Find(f, Caption) IsNot Nothing)
         Dim Shown As String = ""
         Dialog.Invoke(Sub()
                           Dim Message = Dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -70,25 +71,27 @@ Module Ui
                               If Box Is Nothing Then Box = Find(Of TextBox)(Dialog, Function(c) True)
                               Box.Text = Text
                           End If
-                          Find(Of Button)(Dialog, Function(b) b.Text.Replace("&", "") = Button).PerformClick()
+                          Find(Dialog, Caption).PerformClick()
                       End Sub)
         ' It closes once its modal loop sees the answer: until then it could be taken for the next one.
-        Dim Deadline As Date = Now.AddSeconds(30)
-        Do While Dialog.Visible AndAlso Not Dialog.IsDisposed
-            If Now > Deadline Then Throw New TimeoutException("The dialog stays open")
-            Thread.Sleep(50)
-        Loop
+        WaitFor(Function() Not Dialog.Visible OrElse Dialog.IsDisposed, Function() "The dialog stays open")
         Return Shown
     End Function
 
     ''' <summary>Waits until a form that closes itself when done is gone.</summary>
     Public Sub WaitUntilClosed(ByVal Name As String)
-        Dim Deadline As Date = Now.AddSeconds(30)
-        Do While AllForms().Any(Function(f) f.Name = Name)
-            If Now > Deadline Then Throw New TimeoutException(Name & " stays open")
-            Thread.Sleep(100)
-        Loop
+        WaitFor(Function() Not AllForms().Any(Function(f) f.Name = Name), Function() Name & " stays open")
     End Sub
+
+    ''' <summary>Runs a program, on the given X display if one is named, and returns what it printed.</summary>
+    Public Function Output(ByVal Program As String, ByVal Arguments As String, Optional ByVal Display As String = Nothing) As String
+        Dim Info As New Diagnostics.ProcessStartInfo(Program, Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        If Display IsNot Nothing Then Info.EnvironmentVariables("DISPLAY") = Display
+        Using Started As Diagnostics.Process = Diagnostics.Process.Start(Info)
+            Output = Started.StandardOutput.ReadToEnd()
+            Started.WaitForExit()
+        End Using
+    End Function
 
     ' A click as the mouse gives it: a check box toggles, then raises Click.
     Public Sub Click(ByVal Target As Control)
@@ -107,15 +110,23 @@ Module Ui
     End Function
 
     Private Function WaitForForm(ByVal Fits As Func(Of Form, Boolean)) As Form
+        Dim Found As Form = Nothing
+        WaitFor(Function()
+                    Found = AllForms().FirstOrDefault(Fits)
+                    Return Found IsNot Nothing
+                End Function,
+                Function() "No such window among: " & String.Join(", ", AllForms().Select(Function(f) f.GetType().Name & "/" & f.Visible & "/" & String.Join("+", Controls(Of Button)(f).Select(Function(b) b.Text)))))
+        Return Found
+    End Function
+
+    ''' <summary>Waits up to 30 seconds for Done to hold, then fails with the text of Failure.</summary>
+    Private Sub WaitFor(ByVal Done As Func(Of Boolean), ByVal Failure As Func(Of String))
         Dim Deadline As Date = Now.AddSeconds(30)
-        Do
-            For Each f As Form In AllForms()
-                If Fits(f) Then Return f
-            Next
-            If Now > Deadline Then Throw New TimeoutException("No such window among: " & String.Join(", ", AllForms().Select(Function(f) f.GetType().Name & "/" & f.Visible & "/" & String.Join("+", Controls(Of Button)(f).Select(Function(b) b.Text)))))
+        Do Until Done()
+            If Now > Deadline Then Throw New TimeoutException(Failure())
             Thread.Sleep(100)
         Loop
-    End Function
+    End Sub
 
     Private Function Controls(Of T As Control)(ByVal Parent As Control) As List(Of T)
         Dim Found As New List(Of T)
