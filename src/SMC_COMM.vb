@@ -461,7 +461,7 @@ Module SMC_COMM
                 ' marks the thumbwheel form, as in "N" & Chr(13) & "@1G".
                 If Microsoft.VisualBasic.Right(Command, 1) = "G" Then
                     If (Microsoft.VisualBasic.Mid(Command, 3, 1)) = "@" Then
-                        frmCommands.txtComment3.Text = Comment
+                        frmCommands.txtComment2.Text = Comment
                         frmCommands.TabControl1.SelectedIndex = 2
                         frmCommands.optSetThumbwheel.Checked = True
                     Else
@@ -782,11 +782,11 @@ Module SMC_COMM
                 End If
             Case "/"
                 If (Microsoft.VisualBasic.Mid(Command, 2, 1)) = "0" Then
-                    frmCommands.txtComment3.Text = Comment
+                    frmCommands.txtComment2.Text = Comment
                     frmCommands.TabControl1.SelectedIndex = 2
                     frmCommands.optThumbwheelOff.Checked = True
                 Else
-                    frmCommands.txtComment3.Text = Comment
+                    frmCommands.txtComment2.Text = Comment
                     frmCommands.TabControl1.SelectedIndex = 2
                     frmCommands.optThumbwheelOn.Checked = True
                 End If

@@ -434,7 +434,7 @@ Partial Public Class frmMain
 		
 		SerialPort1.Write("@" & SMC_COMM.Axis & "EA1" & vbCr)
 		
-		Label18.Visible = True
+		Label1.Visible = True
 		
 	End Sub
 	
@@ -448,7 +448,7 @@ Partial Public Class frmMain
 		
 		SerialPort1.Write("@" & SMC_COMM.Axis & "EA0" & vbCr)
 		
-		Label18.Visible = False
+		Label1.Visible = False
 		
 	End Sub
 	

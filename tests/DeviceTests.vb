@@ -68,4 +68,51 @@ Public Class DeviceTests
                    MyProject.Forms.frmErrorCodes.cmdOK.PerformClick()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub EncoderTabVerifyShowsTheValuesJustSent()
+        Connect()
+        Ui.Run(Sub()
+                   Dim Main = MyProject.Forms.frmMain
+                   Main.TabControl1.SelectedIndex = 1
+                   Ui.Click(Main.optEncoderOn)
+                   ' Encoder Auto ON shows this tab's retries note, not the first tab's "2".
+                   Assert.True(Main.Label1.Visible)
+                   For Each Setting In {Tuple.Create(Main.txtSendDelay, Main.cmdSendDelay, "250"), Tuple.Create(Main.txtSendRatio, Main.cmdSendRatio, "1.5"),
+                                        Tuple.Create(Main.txtSendRetries, Main.cmdSendRetries, "3"), Tuple.Create(Main.txtSendWindow, Main.cmdSendWindow, "12"),
+                                        Tuple.Create(Main.txtSendOutputPosition, Main.cmdSendOutputPosition, "100"),
+                                        Tuple.Create(Main.txtSendStepsBetweenOutputs, Main.cmdSendStepsBetweenOutputs, "200"),
+                                        Tuple.Create(Main.txtSendNumberOfOutputs, Main.cmdSendNumberOfOutputs, "4"),
+                                        Tuple.Create(Main.txtSendRegistrationIndex, Main.cmdSendRegistrationIndex, "5000")}
+                       Setting.Item1.Text = Setting.Item3
+                       Setting.Item2.PerformClick()
+                   Next
+                   Main.optEncoderOn.Checked = False
+                   Main.cmdVerifyParameters1.PerformClick()
+                   Assert.True(Main.optEncoderOn.Checked)
+                   Assert.Equal({"Encoder Delay: 250", "Motor Ratio: 1.5", "Encoder Retries: 3", "Encoder Window: 12", "1st Output Position: 100",
+                                 "Steps Between Outputs: 200", "# of Output Counts: 4", "Registration Index: 5000"},
+                                {Main.lblEncoderDelay.Text, Main.lblMotorRatio.Text, Main.lblEncoderRetries.Text, Main.lblEncoderWindow.Text,
+                                 Main.lblOutputPosition.Text, Main.lblOutputSteps.Text, Main.lblOutputCounts.Text, Main.lblRegistrationIndex.Text})
+                   Main.TabControl1.SelectedIndex = 0
+                   Assert.True(Main.Label18.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnalogTabVerifyShowsTheLimitsJustSent()
+        Connect()
+        Ui.Run(Sub()
+                   Dim Main = MyProject.Forms.frmMain
+                   Main.TabControl1.SelectedIndex = 2
+                   For Each Setting In {Tuple.Create(Main.txtAnalogSpeedLow, Main.cmdAnalogSpeedLow, "200"), Tuple.Create(Main.txtAnalogSpeedHigh, Main.cmdAnalogSpeedHigh, "3000"),
+                                        Tuple.Create(Main.txtAnalogPositionLow, Main.cmdAnalogPositionLow, "100"), Tuple.Create(Main.txtAnalogPositionHigh, Main.cmdAnalogPositionHigh, "900")}
+                       Setting.Item1.Text = Setting.Item3
+                       Setting.Item2.PerformClick()
+                   Next
+                   Main.cmdVerifyParameters2.PerformClick()
+                   Assert.Equal({"Analog Speed Lower: 200", "Analog Speed Upper: 3000", "Analog Position Lower: 100", "Analog Position Upper: 900"},
+                                {Main.lblAnalogSpeedLower.Text, Main.lblAnalogSpeedUpper.Text, Main.lblAnalogPositionLower.Text, Main.lblAnalogPositionUpper.Text})
+               End Sub)
+    End Sub
 End Class
