@@ -40,4 +40,34 @@ Public Class SettingsTests
         DeviceTests.Connect()
         Ui.Run(Sub() Assert.Equal("The Unit is Connected", MyProject.Forms.frmMain.lblConnected.Text))
     End Sub
+
+    ''' <summary>
+    ''' Setup > Define Axis gives the unit axis n, then Setup > Select Axis points the program at it,
+    ''' and Connect reaches the unit there. Returns the axis the unit had.
+    ''' </summary>
+    Private Shared Function MoveToAxis(ByVal Axis As String) As String
+        Dim Defined As String = ""
+        Ui.Run(Sub()
+                   MyProject.Forms.frmMain.mnuDefineAxis.PerformClick()
+                   Defined = MyProject.Forms.frmAxisDefine.lblCurrentAxis.Text
+                   MyProject.Forms.frmAxisDefine.txtChangeAxis.Text = Axis
+                   MyProject.Forms.frmAxisDefine.cmdOK.PerformClick()
+                   MyProject.Forms.frmMain.mnuSelectAxis.PerformClick()
+                   MyProject.Forms.frmAxisSelect.txtSelectAxis.Text = Axis
+                   MyProject.Forms.frmAxisSelect.cmdOK.PerformClick()
+                   Assert.Equal(Axis, SMC_COMM.Axis)
+                   MyProject.Forms.frmMain.TabControl1.SelectedIndex = 0
+                   MyProject.Forms.frmMain.cmdConnect.PerformClick()
+                   Assert.Equal("The Unit is Connected", MyProject.Forms.frmMain.lblConnected.Text)
+               End Sub)
+        Assert.Equal(Axis, StoredSetting(2))
+        Return Defined
+    End Function
+
+    <Fact>
+    Public Sub DefineAndSelectAxisMoveTheUnitAndTheProgramToIt()
+        DeviceTests.Connect()
+        Assert.Equal("Current Axis Definition:1", MoveToAxis("2"))
+        Assert.Equal("Current Axis Definition:2", MoveToAxis("1"))
+    End Sub
 End Class
