@@ -10,6 +10,12 @@ Public Class DeviceTests
                End Sub)
     End Sub
 
+    ''' <summary>Types a value into a box and presses the button that sends it.</summary>
+    Private Shared Sub Send(ByVal Box As TextBox, ByVal Button As Button, ByVal Value As String)
+        Box.Text = Value
+        Button.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub ConnectShowsTheUnitAndItsVersion()
         Ui.Run(Sub()
@@ -78,15 +84,14 @@ Public Class DeviceTests
                    Ui.Click(Main.optEncoderOn)
                    ' Encoder Auto ON shows this tab's retries note, not the first tab's "2".
                    Assert.True(Main.Label1.Visible)
-                   For Each Setting In {Tuple.Create(Main.txtSendDelay, Main.cmdSendDelay, "250"), Tuple.Create(Main.txtSendRatio, Main.cmdSendRatio, "1.5"),
-                                        Tuple.Create(Main.txtSendRetries, Main.cmdSendRetries, "3"), Tuple.Create(Main.txtSendWindow, Main.cmdSendWindow, "12"),
-                                        Tuple.Create(Main.txtSendOutputPosition, Main.cmdSendOutputPosition, "100"),
-                                        Tuple.Create(Main.txtSendStepsBetweenOutputs, Main.cmdSendStepsBetweenOutputs, "200"),
-                                        Tuple.Create(Main.txtSendNumberOfOutputs, Main.cmdSendNumberOfOutputs, "4"),
-                                        Tuple.Create(Main.txtSendRegistrationIndex, Main.cmdSendRegistrationIndex, "5000")}
-                       Setting.Item1.Text = Setting.Item3
-                       Setting.Item2.PerformClick()
-                   Next
+                   Send(Main.txtSendDelay, Main.cmdSendDelay, "250")
+                   Send(Main.txtSendRatio, Main.cmdSendRatio, "1.5")
+                   Send(Main.txtSendRetries, Main.cmdSendRetries, "3")
+                   Send(Main.txtSendWindow, Main.cmdSendWindow, "12")
+                   Send(Main.txtSendOutputPosition, Main.cmdSendOutputPosition, "100")
+                   Send(Main.txtSendStepsBetweenOutputs, Main.cmdSendStepsBetweenOutputs, "200")
+                   Send(Main.txtSendNumberOfOutputs, Main.cmdSendNumberOfOutputs, "4")
+                   Send(Main.txtSendRegistrationIndex, Main.cmdSendRegistrationIndex, "5000")
                    Main.optEncoderOn.Checked = False
                    Main.cmdVerifyParameters1.PerformClick()
                    Assert.True(Main.optEncoderOn.Checked)
@@ -105,11 +110,10 @@ Public Class DeviceTests
         Ui.Run(Sub()
                    Dim Main = MyProject.Forms.frmMain
                    Main.TabControl1.SelectedIndex = 2
-                   For Each Setting In {Tuple.Create(Main.txtAnalogSpeedLow, Main.cmdAnalogSpeedLow, "200"), Tuple.Create(Main.txtAnalogSpeedHigh, Main.cmdAnalogSpeedHigh, "3000"),
-                                        Tuple.Create(Main.txtAnalogPositionLow, Main.cmdAnalogPositionLow, "100"), Tuple.Create(Main.txtAnalogPositionHigh, Main.cmdAnalogPositionHigh, "900")}
-                       Setting.Item1.Text = Setting.Item3
-                       Setting.Item2.PerformClick()
-                   Next
+                   Send(Main.txtAnalogSpeedLow, Main.cmdAnalogSpeedLow, "200")
+                   Send(Main.txtAnalogSpeedHigh, Main.cmdAnalogSpeedHigh, "3000")
+                   Send(Main.txtAnalogPositionLow, Main.cmdAnalogPositionLow, "100")
+                   Send(Main.txtAnalogPositionHigh, Main.cmdAnalogPositionHigh, "900")
                    Main.cmdVerifyParameters2.PerformClick()
                    Assert.Equal({"Analog Speed Lower: 200", "Analog Speed Upper: 3000", "Analog Position Lower: 100", "Analog Position Upper: 900"},
                                 {Main.lblAnalogSpeedLower.Text, Main.lblAnalogSpeedUpper.Text, Main.lblAnalogPositionLower.Text, Main.lblAnalogPositionUpper.Text})

@@ -45,11 +45,10 @@ Public Class FileTests
                End Sub)
         Ui.Finish(Ui.Post(Sub() MyProject.Forms.frmMain.cmdOpen.PerformClick()), "Open", Saved)
         Ui.Run(Sub()
-                   Dim Rows = SMC_COMM.dsProgram.Tables("Program").Rows
                    Assert.Equal(Saved, SMC_COMM.ProgramName)
-                   Assert.Equal({"A1000", "N400" & vbCr & "@1G", "Q"}, Rows.Cast(Of DataRow).Select(Function(r) CStr(r(2))))
-                   Assert.Equal("ramp", Rows(0)(4))
-                   Assert.Equal({0L, 5L, 12L}, Rows.Cast(Of DataRow).Select(Function(r) CLng(r(1))))
+                   Assert.Equal({"A1000", "N400" & vbCr & "@1G", "Q"}, Ui.Commands())
+                   Assert.Equal("ramp", SMC_COMM.dsProgram.Tables("Program").Rows(0)(4))
+                   Assert.Equal({0L, 5L, 12L}, Ui.Addresses())
                End Sub)
     End Sub
 End Class

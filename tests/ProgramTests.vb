@@ -36,9 +36,8 @@ Public Class ProgramTests
                    MyProject.Forms.frmMain.cmdNew.PerformClick()
                    MyProject.Forms.frmMain.cmdUpload.PerformClick()
                    SMC_COMM.NeedToSave = False
-                   Dim Rows = SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow)
-                   Assert.Equal({"A2500", "L5", "N400" & vbCr & "@1G", "O1=1", "<5_3", "X5", "Q"}, Rows.Select(Function(r) CStr(r(2))))
-                   Assert.Equal({0L, 5L, 5L, 12L, 15L, 20L, 24L}, Rows.Select(Function(r) CLng(r(1))))
+                   Assert.Equal({"A2500", "L5", "N400" & vbCr & "@1G", "O1=1", "<5_3", "X5", "Q"}, Ui.Commands())
+                   Assert.Equal({0L, 5L, 5L, 12L, 15L, 20L, 24L}, Ui.Addresses())
                End Sub)
     End Sub
 

@@ -78,6 +78,16 @@ Module Ui
         Return Shown
     End Function
 
+    ''' <summary>The program table's commands (column 2), row by row.</summary>
+    Public Function Commands() As String()
+        Return SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(2))).ToArray()
+    End Function
+
+    ''' <summary>The program table's byte addresses (column 1), row by row.</summary>
+    Public Function Addresses() As Long()
+        Return SMC_COMM.dsProgram.Tables("Program").Rows.Cast(Of DataRow).Select(Function(r) CLng(r(1))).ToArray()
+    End Function
+
     ''' <summary>Waits until a form that closes itself when done is gone.</summary>
     Public Sub WaitUntilClosed(ByVal Name As String)
         WaitFor(Function() Not AllForms().Any(Function(f) f.Name = Name), Function() Name & " stays open")
