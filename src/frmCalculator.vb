@@ -252,8 +252,8 @@ Partial Public Class frmCalculator
         If txtReadout.Text.Length = 0 Then
             Exit Sub
         Else
-            ' Equal does nothing while the stored operand is 0.
-            If ValHolder1 = 0 Then Exit Sub
+            ' Equal does nothing while no operator is pending.
+            If CalcFunc = String.Empty Then Exit Sub
             CalculateTotals()
             ' Clearing the operator makes the next operator take the shown result as a fresh left
             ' operand.
@@ -291,7 +291,7 @@ Partial Public Class frmCalculator
             If HasDecimal = True Then
                 Exit Sub
             Else
-                If txtReadout.Text.Length > 1 Then
+                If txtReadout.Text.Length > 0 Then
                     If txtReadout.Text = "0" Then
                         Exit Sub
                     Else
@@ -300,6 +300,7 @@ Partial Public Class frmCalculator
                     End If
                 Else
                     txtReadout.Text = "0."
+                    HasDecimal = True
                 End If
             End If
         End If
@@ -313,19 +314,21 @@ Partial Public Class frmCalculator
             End If
             txtReadout.Text = txtReadout.Text.Remove(Len(txtReadout.Text) - 1, 1)
         End If
-        ' An emptied readout shows 0, and the next digit replaces it.
-        If txtReadout.Text.Length = 0 Then
+        ' An emptied readout, or one left with only a minus sign, shows 0, and the next digit
+        ' replaces it.
+        If txtReadout.Text.Length = 0 Or txtReadout.Text = "-" Then
             InputStatus = False
             txtReadout.Text = "0"
         End If
     End Sub
 
     ''' <summary>
-    ''' RPS = PPS / steps per rev. With 400 steps, 2000 PPS gives 5 RPS. Only a box reading exactly
-    ''' "0" is refused; LostFocus turns an empty box into "0".
+    ''' RPS = PPS / steps per rev. With 400 steps, 2000 PPS gives 5 RPS. A box whose value is 0 is
+    ''' refused; LostFocus turns an empty box into "0". An empty readout is left as it is.
     ''' </summary>
     Private Sub cmdPPStoRPS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPPStoRPS.Click
-        If txtStepsPerRev.Text = "0" Then
+        If txtReadout.Text.Length = 0 Then Exit Sub
+        If Val(txtStepsPerRev.Text) = 0 Then
             MsgBox("The Step Per Rev value can not equal 0")
         Else
             txtReadout.Text = CDbl(txtReadout.Text) / Val(txtStepsPerRev.Text)
@@ -336,6 +339,7 @@ Partial Public Class frmCalculator
 
     Private Sub cmdRPStoPPS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRPStoPPS.Click
         ' PPS = RPS × steps per rev. With 400 steps, 5 RPS gives 2000 PPS.
+        If txtReadout.Text.Length = 0 Then Exit Sub
         txtReadout.Text = Val(txtStepsPerRev.Text) * CDbl(txtReadout.Text)
         HasDecimal = False
         InputStatus = False
