@@ -586,74 +586,74 @@ Module SMC_COMM
                 e = Microsoft.VisualBasic.Right(e, Microsoft.VisualBasic.Len(e) - 1)
                 If Microsoft.VisualBasic.Mid(e, 2, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 4)
                     End If
                 End If
                 If Microsoft.VisualBasic.Mid(e, 3, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 4)
                     End If
                 End If
                 If Microsoft.VisualBasic.Mid(e, 4, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 4)
                     End If
                 End If
                 If Microsoft.VisualBasic.Mid(e, 5, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 4)
                     End If
                 End If
                 frmCommands.txtComment2.Text = Comment
@@ -667,74 +667,74 @@ Module SMC_COMM
                 e = Microsoft.VisualBasic.Right(e, Microsoft.VisualBasic.Len(e) - 1)
                 If Microsoft.VisualBasic.Mid(e, 2, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(3, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 1)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 4)
                     End If
                 End If
                 If Microsoft.VisualBasic.Mid(e, 3, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(4, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 2)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 4)
                     End If
                 End If
                 If Microsoft.VisualBasic.Mid(e, 4, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(5, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 3)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 4)
                     End If
                 End If
                 If Microsoft.VisualBasic.Mid(e, 5, 1) = "_" Then
                     If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 1)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 1)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 2)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 2)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 3)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 3)
                     End If
                     If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = e.Substring(1, 1)
-                        ParameterTmp = e.Substring(6, 4)
+                        tmp = Microsoft.VisualBasic.Left(e, 4)
+                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 4)
                     End If
                 End If
                 frmCommands.txtComment2.Text = Comment

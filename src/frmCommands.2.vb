@@ -501,6 +501,8 @@ Partial Public Class frmCommands
                     Exit For
                 End If
             Next
+            ' A minus sign may lead, as the range allows negative positions.
+            If Count1 = 1 And Mid(txtGoAbsolute.Text, 1, 1) = "-" Then Valid = True
             If Valid = False Then txtGoAbsolute.Text = ""
         Next
 
@@ -544,6 +546,8 @@ Partial Public Class frmCommands
                     Exit For
                 End If
             Next
+            ' A minus sign may lead, as the range allows negative positions.
+            If Count1 = 1 And Mid(txtSetPosition.Text, 1, 1) = "-" Then Valid = True
             If Valid = False Then txtSetPosition.Text = ""
         Next
 
