@@ -114,11 +114,12 @@ Partial Public Class frmMain
 
     Private Sub FrmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Dim Response As Short
-        ' Closing always continues. Choosing No discards the changes.
+        ' Choosing No discards the changes. Choosing Yes closes only once the save is done.
         If SMC_COMM.NeedToSave = True Then
             Response = MsgBox("Warning: The current program has not been saved.  Click Yes to to save or No to loose your changes.", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo)
             If Response = MsgBoxResult.Yes Then
                 cmdSave_Click(cmdSave, New System.EventArgs())
+                If SMC_COMM.NeedToSave = True Then e.Cancel = True
             End If
         End If
     End Sub
@@ -265,6 +266,7 @@ Partial Public Class frmMain
 
         Exit Sub
 Err_Renamed:
+        SMC_COMM.conProgram.Close()
         Select Case Err.Number
             ' VB error 70 is "Permission denied".
             Case 70
@@ -344,6 +346,8 @@ Err_Renamed:
 
         Catch ex As Exception
             MessageBox.Show(ex.Message + " - " + ex.Source)
+            ' The program is still unsaved.
+            SMC_COMM.NeedToSave = True
 
             'Close the connection to the database
             SMC_COMM.conProgram.Close()
@@ -392,8 +396,7 @@ Err_Renamed:
         Dim PrintLeft As Integer
         Dim PrintTop As Integer
 
-        ' This runs on every page. The menus are enabled again only after the loop finishes all
-        ' remaining rows.
+        ' This runs on every page. The menus are enabled again once the last row is printed.
         MouseHourglass()
 
         ' Mono draws printed text in points (1/72 inch), not hundredths of an inch, and keeps one
@@ -424,11 +427,11 @@ Err_Renamed:
             PrintLeft = e.MarginBounds.Left
 
             ' Columns 0, 2, 3 and 4 are printed at fixed offsets of 0, 45, 200 and 500 from the
-            ' left margin. Column 1 is never printed.
-            e.Graphics.DrawString(CStr(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(0)), DataFont, Brushes.Black, PrintLeft, PrintTop)
-            e.Graphics.DrawString(CStr(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(2)), DataFont, Brushes.Black, PrintLeft + 45, PrintTop)
-            e.Graphics.DrawString(CStr(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(3)), DataFont, Brushes.Black, PrintLeft + 200, PrintTop)
-            e.Graphics.DrawString(CStr(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(4)), DataFont, Brushes.Black, PrintLeft + 500, PrintTop)
+            ' left margin. Column 1 is never printed. An empty (null) cell prints as nothing.
+            e.Graphics.DrawString(Convert.ToString(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(0)), DataFont, Brushes.Black, PrintLeft, PrintTop)
+            e.Graphics.DrawString(Convert.ToString(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(2)), DataFont, Brushes.Black, PrintLeft + 45, PrintTop)
+            e.Graphics.DrawString(Convert.ToString(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(3)), DataFont, Brushes.Black, PrintLeft + 200, PrintTop)
+            e.Graphics.DrawString(Convert.ToString(SMC_COMM.dsProgram.Tables("Program").Rows(j).Item(4)), DataFont, Brushes.Black, PrintLeft + 500, PrintTop)
 
             PrintTop = PrintTop + DataSpacer
             ' A page ends when one more 17-unit row would pass the bottom margin. HasMorePages is
@@ -439,6 +442,7 @@ Err_Renamed:
                     e.HasMorePages = True
                 Else
                     e.HasMorePages = False
+                    MouseNormal()
                 End If
                 Exit Sub
             End If

@@ -51,4 +51,22 @@ Public Class FileTests
                    Assert.Equal({0L, 5L, 12L}, Ui.Addresses())
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ClosingStaysOpenWhenTheAskedForSaveIsCancelled()
+        Dim Closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Ui.Run(Sub()
+                   SMC_COMM.Add_Command("A1000", "")
+                   SMC_COMM.NeedToSave = True
+               End Sub)
+        ' The form's closing event as the window's close button raises it, without the close itself.
+        Dim Posted = Ui.Post(Sub() GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MyProject.Forms.frmMain, {Closing}))
+        Ui.Answer("Yes")
+        Ui.Finish(Posted, "Cancel")
+        Assert.True(Closing.Cancel)
+        Ui.Run(Sub()
+                   Assert.True(SMC_COMM.NeedToSave)
+                   SMC_COMM.NeedToSave = False
+               End Sub)
+    End Sub
 End Class

@@ -45,4 +45,35 @@ Public Class PrintTests
             Assert.Contains("Memory: 397 of 2046 bytes used.", Text)
         Next
     End Sub
+
+    <Fact>
+    Public Sub PrintOfAFullPageWithAnEmptyCellGivesBackTheMenus()
+        Dim Main As frmMain = Nothing
+        Dim Controller As Drawing.Printing.PrintController = Nothing
+        Dim Preview As New Drawing.Printing.PreviewPrintController()
+        Ui.Run(Sub()
+                   Main = MyProject.Forms.frmMain
+                   SMC_COMM.NeedToSave = False
+                   Main.cmdNew.PerformClick()
+                   ' Rows sit 17 apart from 102, down to 50 above the page's foot: fill the page exactly.
+                   Dim Bottom As Integer = Main.PrintDocument.DefaultPageSettings.PaperSize.Height - 50
+                   For Row As Integer = 1 To (Bottom - 119) \ 17 + 1
+                       SMC_COMM.Add_Command("A" & (1000 + Row), "")
+                   Next
+                   SMC_COMM.UpdateAddress()
+                   SMC_COMM.dsProgram.Tables("Program").Rows(0)(4) = DBNull.Value
+                   Controller = Main.PrintDocument.PrintController
+                   Main.PrintDocument.PrintController = Preview
+               End Sub)
+        Try
+            Ui.Finish(Ui.Post(Sub() Main.cmdPrint.PerformClick()), "OK")
+            Ui.Run(Sub()
+                       Assert.Equal(1, Preview.GetPreviewPageInfo().Length)
+                       Assert.True(Main.mnuFile.Enabled)
+                       Assert.Equal(Cursors.Default, Main.Cursor)
+                   End Sub)
+        Finally
+            Ui.Run(Sub() Main.PrintDocument.PrintController = Controller)
+        End Try
+    End Sub
 End Class
