@@ -7,7 +7,9 @@ Module Communications
         ' it returns "" and sets ErrorMessage, so callers must check for an empty reply.
         While frmMain.SerialPort1.BytesToRead = 0
             System.Windows.Forms.Application.DoEvents()
-            If DateAndTime.Timer - ReceiveDelayTimer > 0.5 Then GoTo TimeOut
+            ' Timer restarts from 0 at midnight; the difference is then far below 0, which ends the
+            ' wait too.
+            If Math.Abs(DateAndTime.Timer - ReceiveDelayTimer) > 0.5 Then GoTo TimeOut
         End While
 
         i = 0
@@ -172,6 +174,7 @@ TimeOut:
 1:
         MsgBox("An Error occurred while trying to connect", MsgBoxStyle.Critical)
         Connected = False
+        TryToConnect = False
 
     End Function
     Public Function OpenAndConnect() As Boolean

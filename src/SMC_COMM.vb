@@ -1364,7 +1364,9 @@ Module SMC_COMM
         Dim Start As Single = DateAndTime.Timer
         ' Timer counts seconds since midnight. DoEvents handles pending window messages on each
         ' pass, so the form stays responsive and its event handlers can run during the wait.
-        Do While ((DateAndTime.Timer - Start) < x)    'use timer to get 1/2 sec pause
+        ' At midnight Timer restarts from 0; the difference is then far below 0, which ends the
+        ' pause too.
+        Do While (Math.Abs(DateAndTime.Timer - Start) < x)    'use timer to get 1/2 sec pause
             Application.DoEvents()                  'makes the pause more acurate
         Loop
 

@@ -33,8 +33,8 @@ Partial Public Class frmMain
 	
 	''' <summary>
 	''' Str gives a leading space for non-negative numbers, so Right(...,1) is the bare digit. A
-	''' single non-digit anywhere clears the whole box, not just that character. A minus sign clears
-	''' it too, so a negative value cannot be kept by typing.
+	''' single non-digit anywhere clears the whole box, not just that character. Only a leading
+	''' minus sign is kept, for a negative position.
 	''' </summary>
 	Private Sub txtAbsolutePosition_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAbsolutePosition.KeyUp
 		
@@ -50,6 +50,7 @@ Partial Public Class frmMain
 					Exit For
 				End If
 			Next ValidNumber
+			If CharCount = 1 And Mid(txtAbsolutePosition.Text, 1, 1) = "-" Then ValidData = True
 			
 			If ValidData = False Then
 				txtAbsolutePosition.Text = ""
@@ -60,14 +61,14 @@ Partial Public Class frmMain
 	End Sub
 	
 	''' <summary>
-	''' Val returns 0 for empty text or text that does not start with a number. Values above 8388607
-	''' are clamped to 8388607.
+	''' Val returns 0 for empty text or text that does not start with a number. Values are clamped
+	''' to -8388607 to 8388607.
 	''' </summary>
 	Private Sub txtAbsolutePosition_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAbsolutePosition.Leave
 		
-		If Val(txtAbsolutePosition.Text) < 0 Then
+		If Val(txtAbsolutePosition.Text) < -8388607 Then
 			MsgBox("Warning: The Position lower limit is -8,388,607", MsgBoxStyle.Exclamation)
-			txtAbsolutePosition.Text = 0
+			txtAbsolutePosition.Text = -8388607
 		ElseIf Val(txtAbsolutePosition.Text) > 8388607 Then 
 			MsgBox("Warning: The Position upper limit is 8,388,607", MsgBoxStyle.Exclamation)
 			txtAbsolutePosition.Text = 8388607
@@ -324,11 +325,11 @@ Partial Public Class frmMain
 		lblError.Text = lblError.Text & Communications.ReceiveAscii
 		SerialPort1.Write("@" & SMC_COMM.Axis & "IR" & vbCr)
 		SMC_COMM.Pause(0.05)
-		EncodeTemp = Communications.ReceiveAscii
+		EncodeTemp = CStr(Val(Communications.ReceiveAscii))
 		' The reply is a bit mask of six inputs, decoded from the highest weight down by
 		' subtracting each weight that fits. Example: 37 gives input 6 (remaining 5), then input 3
-		' (remaining 1), then input 1. The decoding assumes a reply of 0 to 63. A reply that is
-		' not a number makes CDbl raise an exception.
+		' (remaining 1), then input 1. The decoding assumes a reply of 0 to 63. An empty reply or
+		' one that is not a number reads as 0.
 		If CDbl(EncodeTemp) > 31 Then
 			chkInput6.CheckState = System.Windows.Forms.CheckState.Checked
 			EncodeTemp = CStr(CDbl(EncodeTemp) - 32)
@@ -366,7 +367,7 @@ Partial Public Class frmMain
 		End If
 		SerialPort1.Write("@" & SMC_COMM.Axis & "VO" & vbCr)
 		SMC_COMM.Pause(0.05)
-		EncodeTemp = Communications.ReceiveAscii
+		EncodeTemp = CStr(Val(Communications.ReceiveAscii))
 		' Same decoding for eight outputs, 0 to 255. Example: 130 checks output 8 (remaining 2),
 		' then output 2. Setting CheckState in code does not raise Click, so this does not send O
 		' commands back to the controller.

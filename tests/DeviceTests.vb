@@ -48,6 +48,40 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub VerifyOfAUnitThatDoesNotAnswerClearsTheInputsAndGivesBackTheMenus()
+        Connect()
+        ' A second pty pair whose other end nobody reads stands for a unit that has gone quiet.
+        Dim Port As String = "/tmp/ttyQuiet-" & Guid.NewGuid().ToString("N")
+        Dim Quiet As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("socat", "pty,raw,echo=0,link=" & Port & " pty,raw,echo=0,link=" & Port & "-other") With {.UseShellExecute = False})
+        Try
+            Do Until IO.File.Exists(Port) AndAlso IO.File.Exists(Port & "-other")
+                Threading.Thread.Sleep(100)
+            Loop
+            Ui.Run(Sub()
+                       Dim Main = MyProject.Forms.frmMain
+                       Main.chkInput1.Checked = True
+                       Main.SerialPort1.Close()
+                       Main.SerialPort1.PortName = Port
+                       Main.SerialPort1.Open()
+                       Try
+                           Main.cmdVerifyParameters.PerformClick()
+                       Finally
+                           Main.SerialPort1.Close()
+                           Main.SerialPort1.PortName = "/tmp/ttySMC60"
+                           Main.SerialPort1.Open()
+                       End Try
+                       Assert.Equal("Acceleration: ", Main.lblAcceleration.Text)
+                       Assert.False(Main.chkInput1.Checked)
+                       Assert.True(Main.mnuFile.Enabled)
+                   End Sub)
+        Finally
+            Quiet.Kill()
+            IO.File.Delete(Port)
+            IO.File.Delete(Port & "-other")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DisconnectedCommandsShowTheNotConnectedMessage()
         Connect()
         Ui.Run(Sub()
