@@ -26,8 +26,7 @@ Public Class EditTests
     <Fact>
     Public Sub AddInsertChangeAndDeleteKeepTheAddresses()
         Ui.Run(Sub()
-                   SMC_COMM.NeedToSave = False
-                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   Ui.NewProgram()
                    MyProject.Forms.frmMain.TabControl1.SelectedIndex = 3
                End Sub)
         Edit(-1, Function(m) m.cmdAdd, Sub(c)
@@ -62,8 +61,7 @@ Public Class EditTests
     <Fact>
     Public Sub ChangeLoadsLoopRowsAndPositionsTakeAMinusSign()
         Ui.Run(Sub()
-                   SMC_COMM.NeedToSave = False
-                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   Ui.NewProgram()
                    MyProject.Forms.frmMain.TabControl1.SelectedIndex = 3
                    SMC_COMM.Add_Command(">12_5", "")
                    SMC_COMM.Add_Command("<3_100", "")
@@ -72,16 +70,15 @@ Public Class EditTests
         ' OK builds each loop row again from the label and count that Change loaded.
         Edit(0, Function(m) m.cmdChange, Sub(c) Return)
         Edit(1, Function(m) m.cmdChange, Sub(c) Return)
-        Dim KeyUp = GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Edit(-1, Function(m) m.cmdAdd, Sub(c)
                                           c.optGoAbsolute.Checked = True
                                           c.txtGoAbsolute.Text = "-500"
-                                          KeyUp.Invoke(c.txtGoAbsolute, {New KeyEventArgs(Keys.D0)})
+                                          Ui.Raise(c.txtGoAbsolute, "OnKeyUp", New KeyEventArgs(Keys.D0))
                                       End Sub)
         Edit(-1, Function(m) m.cmdAdd, Sub(c)
                                           c.optSetPosition.Checked = True
                                           c.txtSetPosition.Text = "-20"
-                                          KeyUp.Invoke(c.txtSetPosition, {New KeyEventArgs(Keys.D0)})
+                                          Ui.Raise(c.txtSetPosition, "OnKeyUp", New KeyEventArgs(Keys.D0))
                                       End Sub)
         Ui.Run(Sub()
                    Assert.Equal({">12_5", "<3_100", "P-500" & vbCr & "@1G", "Z-20"}, Ui.Commands())

@@ -19,8 +19,7 @@ Public Class FileTests
     Public Sub NewEmptiesTheProgram()
         Ui.Run(Sub()
                    SMC_COMM.Add_Command("A1000", "")
-                   SMC_COMM.NeedToSave = False
-                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   Ui.NewProgram()
                    Assert.Equal(0, SMC_COMM.dsProgram.Tables("Program").Rows.Count)
                    Assert.Equal(IO.Path.Combine(Ui.Folder, "temp.accdb"), SMC_COMM.ProgramName.Replace("\", "/"))
                End Sub)
@@ -30,8 +29,7 @@ Public Class FileTests
     Public Sub SaveAsThenOpenGivesBackEveryRow()
         Dim Saved As String = IO.Path.Combine(IO.Path.GetTempPath(), "saved-" & Guid.NewGuid().ToString("N") & ".accdb")
         Ui.Run(Sub()
-                   SMC_COMM.NeedToSave = False
-                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   Ui.NewProgram()
                    SMC_COMM.Add_Command("A1000", "ramp")
                    SMC_COMM.Add_Command("N400" & vbCr & "@1G", "")
                    SMC_COMM.Add_Command("Q", "")
@@ -60,7 +58,7 @@ Public Class FileTests
                    SMC_COMM.NeedToSave = True
                End Sub)
         ' The form's closing event as the window's close button raises it, without the close itself.
-        Dim Posted = Ui.Post(Sub() GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(MyProject.Forms.frmMain, {Closing}))
+        Dim Posted = Ui.Post(Sub() Ui.Raise(MyProject.Forms.frmMain, "OnFormClosing", Closing))
         Ui.Answer("Yes")
         Ui.Finish(Posted, "Cancel")
         Assert.True(Closing.Cancel)

@@ -11,8 +11,7 @@ Public Class PrintTests
     <Fact>
     Public Sub PrintListsEveryRowOverPagesAndEachJobStartsAtRowOne()
         Ui.Run(Sub()
-                   SMC_COMM.NeedToSave = False
-                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   Ui.NewProgram()
                End Sub)
         Assert.Contains("Cannot change empty program", Ui.Finish(Ui.Post(Sub() MyProject.Forms.frmMain.cmdPrint.PerformClick()), "OK"))
 
@@ -53,8 +52,7 @@ Public Class PrintTests
         Dim Preview As New Drawing.Printing.PreviewPrintController()
         Ui.Run(Sub()
                    Main = MyProject.Forms.frmMain
-                   SMC_COMM.NeedToSave = False
-                   Main.cmdNew.PerformClick()
+                   Ui.NewProgram()
                    ' Rows sit 17 apart from 102, down to 50 above the page's foot: fill the page exactly.
                    Dim Bottom As Integer = Main.PrintDocument.DefaultPageSettings.PaperSize.Height - 50
                    For Row As Integer = 1 To (Bottom - 119) \ 17 + 1

@@ -7,8 +7,7 @@ Public Class ProgramTests
     Private Shared Sub SendProgram()
         DeviceTests.Connect()
         Ui.Run(Sub()
-                   SMC_COMM.NeedToSave = False
-                   MyProject.Forms.frmMain.cmdNew.PerformClick()
+                   Ui.NewProgram()
                    For Each Command As String In {"A2500", "LSTART", "N400" & vbCr & "@1G", "O1=1", "<START_3", "XSTART", "Q"}
                        SMC_COMM.Add_Command(Command, "")
                    Next
@@ -46,8 +45,7 @@ Public Class ProgramTests
         DeviceTests.Connect()
         ' 410 five-byte commands take 2050 bytes, 4 more than the unit holds.
         Dim Posted = Ui.Post(Sub()
-                                 SMC_COMM.NeedToSave = False
-                                 MyProject.Forms.frmMain.cmdNew.PerformClick()
+                                 Ui.NewProgram()
                                  For Row As Integer = 1 To 410
                                      SMC_COMM.Add_Command("A1000", "")
                                  Next

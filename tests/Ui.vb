@@ -105,7 +105,18 @@ Module Ui
 
     ' A click as the mouse gives it: a check box toggles, then raises Click.
     Public Sub Click(ByVal Target As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
+        Raise(Target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Calls the control's own On... method for an event, as its window does.</summary>
+    Public Sub Raise(ByVal Target As Control, ByVal Handler As String, ByVal Args As EventArgs)
+        Target.GetType().GetMethod(Handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {Args})
+    End Sub
+
+    ''' <summary>Starts a new, empty program with no unsaved changes to ask about. Call it inside Run.</summary>
+    Public Sub NewProgram()
+        SMC_COMM.NeedToSave = False
+        MyProject.Forms.frmMain.cmdNew.PerformClick()
     End Sub
 
     ' Every window of the program that is a form: Mono leaves its message boxes out of
