@@ -57,7 +57,7 @@ Module SMC_COMM
     ''' </summary>
     Public Function LoadDatabases() As Integer
         'This sub contains code to open a connection to a database.
-        Dim cb As OleDbCommandBuilder
+        Dim cbConfig As OleDbCommandBuilder
 
         Try
             dsConfig = New DataSet()
@@ -96,7 +96,7 @@ Module SMC_COMM
 
         ' The builder must exist before Update so the adapter can form its UPDATE statement from
         ' the SELECT * query. That requires a primary key or unique column in tblMain.
-        cb = New OleDbCommandBuilder(daConfig)
+        cbConfig = New OleDbCommandBuilder(daConfig)
         ' conConfig is closed at this point; the adapter opens and closes it itself for the
         ' update.
         daConfig.Update(dsConfig, "Config")
@@ -137,12 +137,12 @@ Module SMC_COMM
         'It reads the program from the controller and puts the commands
         'back into the database. The program is read in 'rows'.
 
-        Dim [char] As String
+        Dim Reply As String
         ' Reply lines are stored from index 1 up; index 0 is not used.
-        Dim MyArray(1000), s2 As String
+        Dim MyArray(1000), Target As String
         Dim b, i, j, LineNumber, SearchLine As Short
 
-        s2 = ""
+        Target = ""
 
         frmMain.MouseHourglass()
 
@@ -156,7 +156,7 @@ Module SMC_COMM
         Pause(DefaultTimeout)
         ' The reply is read once, after the fixed wait. Text that arrives later is not part of
         ' this upload.
-        [char] = ReceiveAscii()
+        Reply = ReceiveAscii()
 
         'Parse the reply into commands by looking for the "Enter" character
         LineNumber = 0
@@ -166,15 +166,15 @@ Module SMC_COMM
         Do
             ' A "Q" ends the scan. Everything from the Q onward is dropped, and the Q is added
             ' back as its own row after the loop.
-            If Mid([char], i, 1) = "Q" Then Exit Do
+            If Mid(Reply, i, 1) = "Q" Then Exit Do
 
             ' Each carriage return ends one line. The line is stored without it and the scan
             ' restarts on the rest of the reply, so i counts the characters since the last line
             ' break.
-            If Mid([char], i, 1) = Chr(13) Then
-                MyArray(SearchLine) = Mid([char], 1, (i - 1))
+            If Mid(Reply, i, 1) = Chr(13) Then
+                MyArray(SearchLine) = Mid(Reply, 1, (i - 1))
                 LineNumber = LineNumber + 1
-                [char] = Mid([char], i + 1)
+                Reply = Mid(Reply, i + 1)
                 SearchLine += 1
                 i = 0 'and return here to start looking for another enter...
             End If
@@ -252,14 +252,14 @@ Module SMC_COMM
         Do While j <> dsProgram.Tables("Program").Rows.Count
             'Insert Goto labels
             If (Microsoft.VisualBasic.Left(dsProgram.Tables("Program").Rows(j)(2), 1)) = "X" Then
-                ' For a jump "X120", s2 becomes "120", the target address.
-                s2 = Microsoft.VisualBasic.Right(dsProgram.Tables("Program").Rows(j)(2), Len(dsProgram.Tables("Program").Rows(j)(2)) - 1)
+                ' For a jump "X120", Target becomes "120", the target address.
+                Target = Microsoft.VisualBasic.Right(dsProgram.Tables("Program").Rows(j)(2), Len(dsProgram.Tables("Program").Rows(j)(2)) - 1)
                 i = 0
                 Do While i <> dsProgram.Tables("Program").Rows.Count
                     'cycle through the labels and find the one we are looking for with the
-                    're number s2. once found, insert the label command at the function's 
+                    're number Target. once found, insert the label command at the function's 
                     'location, then exit the loop
-                    If s2 = dsProgram.Tables("Program").Rows(i)(1) Then
+                    If Target = dsProgram.Tables("Program").Rows(i)(1) Then
                         'Check to see if the line before the call is a label.
                         'if it is, dont insert the new label
                         If Microsoft.VisualBasic.Left(dsProgram.Tables("Program").Rows(i)(2), 1) = "L" Then
@@ -271,7 +271,7 @@ Module SMC_COMM
                             ' is named after that address, so a target of 120 gives "L120". A
                             ' second jump to the same address finds this label first, because it
                             ' sits at a lower index with the same address, and adds nothing.
-                            CommandToAdd = "L" & s2
+                            CommandToAdd = "L" & Target
                             CommentToAdd = " "
                             Insert_Command(CommandToAdd, CommentToAdd, i)
                             ' Rerunning UpdateAddress renumbers the lines after the insert. The
@@ -289,12 +289,12 @@ Module SMC_COMM
 
                 'Insert loop (<) labels
             ElseIf (Microsoft.VisualBasic.Left(dsProgram.Tables("Program").Rows(j)(2), 1)) = "<" Then
-                ' s2 is the text between the first character and the first underscore, so "<120_5"
-                ' gives "120". The command needs an underscore; without one, s2 keeps its earlier
+                ' Target is the text between the first character and the first underscore, so "<120_5"
+                ' gives "120". The command needs an underscore; without one, Target keeps its earlier
                 ' value.
                 For b = 1 To Len(dsProgram.Tables("Program").Rows(j)(2))
                     If (Microsoft.VisualBasic.Mid(dsProgram.Tables("Program").Rows(j)(2), b, 1)) = "_" Then
-                        s2 = Mid(dsProgram.Tables("Program").Rows(j)(2), 2, b - 2)
+                        Target = Mid(dsProgram.Tables("Program").Rows(j)(2), 2, b - 2)
                         Exit For
                     End If
                 Next
@@ -302,16 +302,16 @@ Module SMC_COMM
                 i = 0
                 Do While i <> dsProgram.Tables("Program").Rows.Count
                     'cycle through the labels and find the one we are looking for with the
-                    're number s2. once found, insert the label command at the function's 
+                    're number Target. once found, insert the label command at the function's 
                     'location, then exit the loop
-                    If s2 = dsProgram.Tables("Program").Rows(i)(1) Then
+                    If Target = dsProgram.Tables("Program").Rows(i)(1) Then
                         'Check to see if the line before the call is a label.
                         'if it is, dont insert the new label
                         If Microsoft.VisualBasic.Left(dsProgram.Tables("Program").Rows(i)(2), 1) = "L" Then
                             'contine without doing anything
                             Exit Do
                         Else
-                            CommandToAdd = "L" & s2
+                            CommandToAdd = "L" & Target
                             CommentToAdd = " "
                             Insert_Command(CommandToAdd, CommentToAdd, i)
                             UpdateAddress()
@@ -329,7 +329,7 @@ Module SMC_COMM
                 ' As for loops: ">40_3" gives "40".
                 For b = 1 To Len(dsProgram.Tables("Program").Rows(j)(2))
                     If (Microsoft.VisualBasic.Mid(dsProgram.Tables("Program").Rows(j)(2), b, 1)) = "_" Then
-                        s2 = Mid(dsProgram.Tables("Program").Rows(j)(2), 2, b - 2)
+                        Target = Mid(dsProgram.Tables("Program").Rows(j)(2), 2, b - 2)
                         Exit For
                     End If
                 Next
@@ -337,16 +337,16 @@ Module SMC_COMM
                 i = 0
                 Do While i <> dsProgram.Tables("Program").Rows.Count
                     'cycle through the labels and find the one we are looking for with the
-                    're number s2. once found, insert the label command at the function's 
+                    're number Target. once found, insert the label command at the function's 
                     'location, then exit the loop
-                    If s2 = dsProgram.Tables("Program").Rows(i)(1) Then
+                    If Target = dsProgram.Tables("Program").Rows(i)(1) Then
                         'Check to see if the line before the call is a label.
                         'if it is, dont insert the new label
                         If Microsoft.VisualBasic.Left(dsProgram.Tables("Program").Rows(i)(2), 1) = "L" Then
                             'contine without doing anything
                             Exit Do
                         Else
-                            CommandToAdd = "L" & s2
+                            CommandToAdd = "L" & Target
                             CommentToAdd = " "
                             Insert_Command(CommandToAdd, CommentToAdd, i)
                             UpdateAddress()
@@ -396,12 +396,12 @@ Module SMC_COMM
         'Handles changing the commands in the program. It opens the frmCommands
         'dialog with the given value then inserts it into the spot that was 
         'selected to change it.
-        Dim e As String
-        Dim tmp As String
-        Dim ParameterTmp As String
-        e = ""
-        tmp = ""
-        ParameterTmp = ""
+        Dim Parameter As String
+        Dim LoopLabel As String
+        Dim TimesToLoop As String
+        Parameter = ""
+        LoopLabel = ""
+        TimesToLoop = ""
 
         'Read in the command letter (I.E. A, B, C, N, etc...)
         Select Case (Microsoft.VisualBasic.Left(Command, 1))
@@ -581,166 +581,166 @@ Module SMC_COMM
                 frmCommands.TabControl1.SelectedIndex = 2
                 frmCommands.optReturn.Checked = True
             Case ">"
-                ' e is the command without its leading ">".
-                e = Command
-                e = Microsoft.VisualBasic.Right(e, Microsoft.VisualBasic.Len(e) - 1)
-                If Microsoft.VisualBasic.Mid(e, 2, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 1)
+                ' Parameter is the command without its leading ">".
+                Parameter = Command
+                Parameter = Microsoft.VisualBasic.Right(Parameter, Microsoft.VisualBasic.Len(Parameter) - 1)
+                If Microsoft.VisualBasic.Mid(Parameter, 2, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 1)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 2)
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 2)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 3)
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 3)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 4)
-                    End If
-                End If
-                If Microsoft.VisualBasic.Mid(e, 3, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 1)
-                    End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 2)
-                    End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 3)
-                    End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 4)
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 4)
                     End If
                 End If
-                If Microsoft.VisualBasic.Mid(e, 4, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 1)
+                If Microsoft.VisualBasic.Mid(Parameter, 3, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 1)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 2)
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 2)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 3)
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 3)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 4)
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 4)
                     End If
                 End If
-                If Microsoft.VisualBasic.Mid(e, 5, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 1)
+                If Microsoft.VisualBasic.Mid(Parameter, 4, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 1)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 2)
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 2)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 3)
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 3)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 4)
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 4)
+                    End If
+                End If
+                If Microsoft.VisualBasic.Mid(Parameter, 5, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 1)
+                    End If
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 2)
+                    End If
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 3)
+                    End If
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 4)
                     End If
                 End If
                 frmCommands.txtComment2.Text = Comment
                 frmCommands.TabControl1.SelectedIndex = 2
-                frmCommands.txtOuterLoopTimesToLoop.Text = ParameterTmp
-                frmCommands.txtOuterLoopLineNumber.Text = tmp
+                frmCommands.txtOuterLoopTimesToLoop.Text = TimesToLoop
+                frmCommands.txtOuterLoopLineNumber.Text = LoopLabel
                 frmCommands.optOuterLoop.Checked = True
             Case "<"
-                ' e is the command without its leading "<".
-                e = Command
-                e = Microsoft.VisualBasic.Right(e, Microsoft.VisualBasic.Len(e) - 1)
-                If Microsoft.VisualBasic.Mid(e, 2, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 1)
+                ' Parameter is the command without its leading "<".
+                Parameter = Command
+                Parameter = Microsoft.VisualBasic.Right(Parameter, Microsoft.VisualBasic.Len(Parameter) - 1)
+                If Microsoft.VisualBasic.Mid(Parameter, 2, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 1)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 2)
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 2)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 3)
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 3)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 1)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 3, 4)
-                    End If
-                End If
-                If Microsoft.VisualBasic.Mid(e, 3, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 1)
-                    End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 2)
-                    End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 3)
-                    End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 2)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 4, 4)
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 1)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 3, 4)
                     End If
                 End If
-                If Microsoft.VisualBasic.Mid(e, 4, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 1)
+                If Microsoft.VisualBasic.Mid(Parameter, 3, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 1)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 2)
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 2)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 3)
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 3)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 3)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 5, 4)
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 2)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 4, 4)
                     End If
                 End If
-                If Microsoft.VisualBasic.Mid(e, 5, 1) = "_" Then
-                    If Microsoft.VisualBasic.Len(e) = 3 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 1)
+                If Microsoft.VisualBasic.Mid(Parameter, 4, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 1)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 4 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 2)
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 2)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 5 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 3)
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 3)
                     End If
-                    If Microsoft.VisualBasic.Len(e) = 6 Then
-                        tmp = Microsoft.VisualBasic.Left(e, 4)
-                        ParameterTmp = Microsoft.VisualBasic.Mid(e, 6, 4)
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 3)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 5, 4)
+                    End If
+                End If
+                If Microsoft.VisualBasic.Mid(Parameter, 5, 1) = "_" Then
+                    If Microsoft.VisualBasic.Len(Parameter) = 3 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 1)
+                    End If
+                    If Microsoft.VisualBasic.Len(Parameter) = 4 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 2)
+                    End If
+                    If Microsoft.VisualBasic.Len(Parameter) = 5 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 3)
+                    End If
+                    If Microsoft.VisualBasic.Len(Parameter) = 6 Then
+                        LoopLabel = Microsoft.VisualBasic.Left(Parameter, 4)
+                        TimesToLoop = Microsoft.VisualBasic.Mid(Parameter, 6, 4)
                     End If
                 End If
                 frmCommands.txtComment2.Text = Comment
                 frmCommands.TabControl1.SelectedIndex = 2
-                frmCommands.txtInnerLoopTimesToLoop.Text = ParameterTmp
-                frmCommands.txtInnerLoopLineNumber.Text = tmp
+                frmCommands.txtInnerLoopTimesToLoop.Text = TimesToLoop
+                frmCommands.txtInnerLoopLineNumber.Text = LoopLabel
                 frmCommands.optInnerLoop.Checked = True
             Case "E"
                 If (Microsoft.VisualBasic.Mid(Command, 2, 1)) = "A" Then
@@ -929,8 +929,8 @@ Module SMC_COMM
         'It also updates the descriptions of the commands.
         Dim ByteNumber, LoopNum As Short
         Dim LoopLabel As String = ""
-        Dim tmp1, LineNumber, b As Short
-        Dim tmp0 As Object
+        Dim InputValue, LineNumber, b As Short
+        Dim InputNumber As Object
         Dim CommandBytes As Short
         Dim a As Short
 
@@ -1107,11 +1107,11 @@ Module SMC_COMM
                     dsProgram.Tables("Program").Rows(LineNumber)(3) = "If input register=" & GetParameter(dsProgram.Tables("Program").Rows(LineNumber)(2)) & ", then execute the next line"
 
                 ElseIf Command = "&" Then
-                    tmp0 = Microsoft.VisualBasic.Mid(dsProgram.Tables("Program").Rows(LineNumber)(2), 2, 1)
+                    InputNumber = Microsoft.VisualBasic.Mid(dsProgram.Tables("Program").Rows(LineNumber)(2), 2, 1)
                     ' The third character must be a digit for CShort. "&21" is described as "If
                     ' input 2=1".
-                    tmp1 = CShort(Microsoft.VisualBasic.Mid(dsProgram.Tables("Program").Rows(LineNumber)(2), 3, 1))
-                    dsProgram.Tables("Program").Rows(LineNumber)(3) = "If input " & tmp0 & "=" & tmp1 & ", then execute the next line "
+                    InputValue = CShort(Microsoft.VisualBasic.Mid(dsProgram.Tables("Program").Rows(LineNumber)(2), 3, 1))
+                    dsProgram.Tables("Program").Rows(LineNumber)(3) = "If input " & InputNumber & "=" & InputValue & ", then execute the next line "
 
                 ElseIf Command = "+" Then
                     dsProgram.Tables("Program").Rows(LineNumber)(3) = "Direction CW"

@@ -22,7 +22,7 @@ Public Class frmAxisSelect
             SMC_COMM.dsConfig.Tables("Config").Rows(2).Item(2) = SMC_COMM.Axis
             ' The builder attaches itself to daConfig so that Update can generate the UPDATE
             ' statement.
-            Dim Command As New OleDbCommandBuilder(SMC_COMM.daConfig)
+            Dim cbConfig As New OleDbCommandBuilder(SMC_COMM.daConfig)
             SMC_COMM.daConfig.Update(SMC_COMM.dsConfig, "Config")
         End If
 

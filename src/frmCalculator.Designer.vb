@@ -10,7 +10,7 @@ Partial Public Class frmCalculator
     Friend WithEvents cmd8 As System.Windows.Forms.Button
     Friend WithEvents cmd9 As System.Windows.Forms.Button
     Friend WithEvents cmdCancel As System.Windows.Forms.Button
-    Friend WithEvents cmdCanceEntry As System.Windows.Forms.Button
+    Friend WithEvents cmdCancelEntry As System.Windows.Forms.Button
     Friend WithEvents cmd4 As System.Windows.Forms.Button
     Friend WithEvents cmd5 As System.Windows.Forms.Button
     Friend WithEvents cmd6 As System.Windows.Forms.Button
@@ -55,7 +55,7 @@ Partial Public Class frmCalculator
         Me.cmd8 = New System.Windows.Forms.Button
         Me.cmd9 = New System.Windows.Forms.Button
         Me.cmdCancel = New System.Windows.Forms.Button
-        Me.cmdCanceEntry = New System.Windows.Forms.Button
+        Me.cmdCancelEntry = New System.Windows.Forms.Button
         Me.cmd4 = New System.Windows.Forms.Button
         Me.cmd5 = New System.Windows.Forms.Button
         Me.cmd6 = New System.Windows.Forms.Button
@@ -188,19 +188,19 @@ Partial Public Class frmCalculator
         Me.cmdCancel.Text = "C"
         Me.cmdCancel.UseVisualStyleBackColor = False
         '
-        'cmdCanceEntry
+        'cmdCancelEntry
         '
-        Me.cmdCanceEntry.BackColor = System.Drawing.SystemColors.Control
-        Me.cmdCanceEntry.Cursor = System.Windows.Forms.Cursors.Default
-        Me.cmdCanceEntry.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmdCanceEntry.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cmdCanceEntry.Location = New System.Drawing.Point(140, 91)
-        Me.cmdCanceEntry.Name = "cmdCanceEntry"
-        Me.cmdCanceEntry.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cmdCanceEntry.Size = New System.Drawing.Size(32, 32)
-        Me.cmdCanceEntry.TabIndex = 37
-        Me.cmdCanceEntry.Text = "CE"
-        Me.cmdCanceEntry.UseVisualStyleBackColor = False
+        Me.cmdCancelEntry.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdCancelEntry.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdCancelEntry.Font = New System.Drawing.Font("Arial", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdCancelEntry.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdCancelEntry.Location = New System.Drawing.Point(140, 91)
+        Me.cmdCancelEntry.Name = "cmdCancelEntry"
+        Me.cmdCancelEntry.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdCancelEntry.Size = New System.Drawing.Size(32, 32)
+        Me.cmdCancelEntry.TabIndex = 37
+        Me.cmdCancelEntry.Text = "CE"
+        Me.cmdCancelEntry.UseVisualStyleBackColor = False
         '
         'cmd4
         '
@@ -441,7 +441,7 @@ Partial Public Class frmCalculator
         Me.Controls.Add(Me.cmd8)
         Me.Controls.Add(Me.cmd9)
         Me.Controls.Add(Me.cmdCancel)
-        Me.Controls.Add(Me.cmdCanceEntry)
+        Me.Controls.Add(Me.cmdCancelEntry)
         Me.Controls.Add(Me.cmd4)
         Me.Controls.Add(Me.cmd5)
         Me.Controls.Add(Me.cmd6)

@@ -265,7 +265,7 @@ Partial Public Class frmCalculator
     ''' <summary>
     ''' Only the current entry is cleared. The stored operand and pending operator are kept.
     ''' </summary>
-    Private Sub cmdCanceEntry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCanceEntry.Click
+    Private Sub cmdCancelEntry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancelEntry.Click
         txtReadout.Text = String.Empty
         HasDecimal = False
     End Sub
@@ -273,7 +273,7 @@ Partial Public Class frmCalculator
     ''' <summary>
     ''' Full reset to the same state the form has after loading.
     ''' </summary>
-    Private Sub cmdCanel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         txtReadout.Text = Format(0, "0")
         ValHolder1 = 0
         ValHolder2 = 0

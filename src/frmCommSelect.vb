@@ -27,7 +27,7 @@ Public Class frmCommSelect
             'Edits the Database
             SMC_COMM.dsConfig.Tables("Config").Rows(0).Item(2) = SMC_COMM.Comport
             SMC_COMM.dsConfig.Tables("Config").Rows(1).Item(2) = CStr(SMC_COMM.BaudRate)
-            Dim Command As New OleDbCommandBuilder(SMC_COMM.daConfig)
+            Dim cbConfig As New OleDbCommandBuilder(SMC_COMM.daConfig)
             SMC_COMM.daConfig.Update(SMC_COMM.dsConfig, "Config")
         End If
 

@@ -351,7 +351,7 @@ Partial Public Class frmMain
 
 
     Private Sub cmdUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpload.Click
-        Dim yn As Short
+        Dim Response As Short
 
         If Not Connected Then
             NotConnectedMessage()
@@ -361,8 +361,8 @@ Partial Public Class frmMain
         ' Answering Yes saves and then exits without uploading, so the user must click Upload
         ' again. Answering No goes on and discards the changes.
         If NeedToSave Then
-            yn = MsgBox("Warning: The current program has not been saved." & vbCr & "Click Yes to to save or No to loose your changes.", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)
-            If yn = vbYes Then
+            Response = MsgBox("Warning: The current program has not been saved." & vbCr & "Click Yes to to save or No to loose your changes.", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+            If Response = vbYes Then
                 cmdSave_Click(cmdUpload, New System.EventArgs)
                 Exit Sub
             End If

@@ -203,7 +203,7 @@ Partial Public Class frmMain
         Dim name As String
         Dim Response As Short
 
-        On Error GoTo Err_Renamed
+        On Error GoTo OpenError
 
         'Go on Program Page
         TabControl1.SelectedIndex = 3
@@ -265,7 +265,7 @@ Partial Public Class frmMain
         lblCurrentFile.Text = SMC_COMM.ProgramName
 
         Exit Sub
-Err_Renamed:
+OpenError:
         SMC_COMM.conProgram.Close()
         Select Case Err.Number
             ' VB error 70 is "Permission denied".

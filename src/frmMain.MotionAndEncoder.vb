@@ -87,7 +87,7 @@ Partial Public Class frmMain
 		
 	End Sub
 	
-	Private Sub cmdSoftSoft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStopSoft.Click
+	Private Sub cmdStopSoft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStopSoft.Click
 		
 		If SMC_COMM.Connected = False Then
 			Communications.NotConnectedMessage()

@@ -40,7 +40,7 @@ Public Class CalculatorTests
                    Assert.Equal("0", Calculator.txtReadout.Text)
                    Calculator.cmdAdd.PerformClick()
                    ' A conversion of a cleared entry leaves it empty.
-                   Calculator.cmdCanceEntry.PerformClick()
+                   Calculator.cmdCancelEntry.PerformClick()
                    Calculator.cmdPPStoRPS.PerformClick()
                    Assert.Equal("", Calculator.txtReadout.Text)
                    Calculator.cmdClose.PerformClick()
