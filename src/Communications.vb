@@ -136,14 +136,14 @@ TimeOut:
         ' The replies to "." and "!" are read and thrown away. Only the "$" reply is used to
         ' identify the unit.
         frmMain.SerialPort1.Write("@" & Axis & "." & vbCr)
-        Pause(0.5)
+        Pause(DefaultTimeout)
         frmMain.SerialPort1.Write("@" & Axis & "!" & vbCr)
-        Pause(0.5)
+        Pause(DefaultTimeout)
 
         If BufferHasData() = True Then s = ReceiveAscii()
         'Start Commands
         frmMain.SerialPort1.Write("@" & Axis & "$" & vbCr)
-        Pause(0.5)
+        Pause(DefaultTimeout)
         If BufferHasData() = True Then
             s = ReceiveAscii()
         Else
@@ -178,7 +178,6 @@ TimeOut:
 
     End Function
     Public Function OpenAndConnect() As Boolean
-        Dim worked As Boolean
         ' Column 2 of config rows 0, 1 and 2 holds the port, baud rate and axis.
         Comport = CStr(dsConfig.Tables("Config").Rows(0).Item(2))
         BaudRate = CInt(dsConfig.Tables("Config").Rows(1).Item(2))
@@ -188,8 +187,7 @@ TimeOut:
         If Mid$(Axis, 2, 1) = " " Then Axis = Microsoft.VisualBasic.Left$(Axis, 1)
         If OpenComport(BaudRate, Comport) = False Then Exit Function
 
-        worked = TryToConnect(Axis)
-        If worked = False Then Return (False) Else Return (True)
+        Return TryToConnect(Axis)
 
 
     End Function

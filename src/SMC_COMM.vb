@@ -28,7 +28,7 @@ Module SMC_COMM
     ''' <summary>
     ''' In bytes; UpdateAddress compares the program total against it.
     ''' </summary>
-    Public Const MemorySize As Short = 2046&
+    Public Const MemorySize As Short = 2046
     Public Change, NeedToSave As Boolean
 
     ''' <summary>
@@ -1208,10 +1208,8 @@ Module SMC_COMM
     ''' </summary>
     Function CheckBytes(ByRef Command As String, ByRef LineNumber As Short) As Short
         'Checks to see how many bytes the command takes.
-        Dim CmdTmp As String
-        CmdTmp = (Microsoft.VisualBasic.Left(Command, 1))
 
-        Select Case CmdTmp
+        Select Case Microsoft.VisualBasic.Left(Command, 1)
             ' Size depends on the command letter, not on the number of digits, so "A1" and
             ' "A30000" both count 5 bytes.
             Case "Q", "S", "F", "G", ".", ",", "+", "-", "="

@@ -4,7 +4,6 @@ Public Class frmAxisDefine
     ''' port was already open and is left open.
     ''' </summary>
     Dim WasOpen As Short
-    Dim TempVar As String
 
     '----------------------------------------------------------------
     'Form Load
@@ -29,10 +28,8 @@ Public Class frmAxisDefine
             ' Gives the controller time to answer before the buffer is read.
             SMC_COMM.Pause(0.05)
 
-            TempVar = Communications.ReceiveAscii
-
             ' The reply is appended to the designer text "Current Axis Definition:".
-            lblCurrentAxis.Text = lblCurrentAxis.Text & TempVar
+            lblCurrentAxis.Text = lblCurrentAxis.Text & Communications.ReceiveAscii
         Catch
 
             MsgBox("Error Opening " & SMC_COMM.Comport & " - The com port is already open by another device (mouse, modem, etc.) or it does not exist.")

@@ -173,7 +173,7 @@ Partial Public Class frmCalculator
         If InputStatus = True Then
             txtReadout.Text &= cmd9.Text
         Else
-            txtReadout.Text = (cmd9.Text)
+            txtReadout.Text = cmd9.Text
             InputStatus = True
         End If
     End Sub

@@ -1,8 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private a As Short
-
 #Region " Analog Position Set Properties "
     Private Sub cmdAnalogPositionLow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAnalogPositionLow.Click
         ' Out-of-range text is reset to the nearest limit and nothing is sent; the user has to set
@@ -327,10 +325,10 @@ Partial Public Class frmMain
         End If
 
 
-        ' 2046 bytes is the limit quoted to the user. frmSend opens only when CodeOKToSend is
+        ' MemorySize is the limit quoted to the user. frmSend opens only when CodeOKToSend is
         ' true.
         If CodeOKToSend = False Then
-            MsgBox("The program size exceeds available memory.  The program cannot be sent until total memory usage is reduced to " & 2046 & " bytes or less.", MsgBoxStyle.Critical)
+            MsgBox("The program size exceeds available memory.  The program cannot be sent until total memory usage is reduced to " & MemorySize & " bytes or less.", MsgBoxStyle.Critical)
             Exit Sub
         Else
             SerialPort1.Write("@" & Axis & "." & vbCr) ' Stop the NVRAM program if it is running

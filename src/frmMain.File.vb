@@ -66,8 +66,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ErrorCode As Short
-
         ' The splash has no OK button while the databases load and the port opens. It is hidden
         ' once the main form is shown.
         frmOpening.cmdOK.Visible = False
@@ -141,7 +139,6 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmdNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdNew.Click
-        Dim i As Short
         Dim Response As Short
 
         'Go on Program Page
@@ -278,8 +275,6 @@ OpenError:
 
     Public Sub cmdSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim answer As Integer
-        Dim i As Integer
-        Dim j As Integer
 
         'Go on Program Page
         TabControl1.SelectedIndex = 3
@@ -335,7 +330,7 @@ OpenError:
                 For k As Integer = 0 To 4
                     cmdInsert.Parameters.AddWithValue("@p" & k, Convert.ToString(dgView.Rows(Index).Cells(k).Value))
                 Next k
-                Dim iRowsAffected = cmdInsert.ExecuteNonQuery
+                cmdInsert.ExecuteNonQuery()
 
             Next Index
 
@@ -391,7 +386,6 @@ OpenError:
         Dim AddrFont As New System.Drawing.Font("Arial", 12, FontStyle.Italic)
         Dim LabelFont As New System.Drawing.Font("Arial", 11, FontStyle.Bold)
         Dim HeadSpacer As Integer = 20
-        Dim i As Integer
         Dim j As Integer
         Dim PrintLeft As Integer
         Dim PrintTop As Integer

@@ -8,11 +8,6 @@ Partial Public Class frmMain
     ''' cases. Otherwise it keeps whatever TabStop the last visited page gave it.
     ''' </summary>
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
-        ' Static keeps the value between calls, once per form instance. Its initializer runs only
-        ' on the first event; after that it holds the index stored at the end of the previous
-        ' call. Int16 is wide enough for SelectedIndex, which is -1 or a page index.
-        Static previous_index As Int16 = TabControl1.SelectedIndex
-
         ' There is no Case Else. An index of -1 (no page selected) or 4 and above changes no
         ' TabStop and reloads nothing, so the previous page's tab order stays in place.
         Select Case TabControl1.SelectedIndex
@@ -448,9 +443,5 @@ Partial Public Class frmMain
                 Me.cmdStop.TabStop = True
         End Select
 
-        'Keep track of previous index in case SMC user tries to leave page
-        'with invalid parameters, so that the selection can be extended and
-        'further modified to address errors
-        previous_index = TabControl1.SelectedIndex
     End Sub
 End Class
