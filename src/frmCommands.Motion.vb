@@ -132,6 +132,12 @@ Partial Public Class frmCommands
             CommandToAdd = ""
         End If
 
+        ' The handle is made again at each opening. A tab chosen before that shows its page but
+        ' leaves the page shown last visible on top of it, so every other page is hidden.
+        For Each Page As TabPage In TabControl1.TabPages
+            If Page IsNot TabControl1.SelectedTab Then Page.Hide()
+        Next
+
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged

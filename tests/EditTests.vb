@@ -42,9 +42,15 @@ Public Class EditTests
                                              c.optBaseSpeed.Checked = True
                                              c.txtBaseSpeed.Text = "100"
                                          End Sub)
-        ' The thumbwheel row opens on its own tab with its comment, and keeps it.
-        Edit(2, Function(m) m.cmdChange, Sub(c) c.optThumbwheelOff.Checked = True)
+        ' The thumbwheel row opens on its own tab with its comment, and keeps it. After the
+        ' motion row's Insert, only that tab's page shows: the Motion page is hidden.
+        Dim Pages As Boolean() = Nothing
+        Edit(2, Function(m) m.cmdChange, Sub(c)
+                                             Pages = {c.TabPage3.Visible, c.TabPage1.Visible}
+                                             c.optThumbwheelOff.Checked = True
+                                         End Sub)
         Ui.Run(Sub()
+                   Assert.Equal({True, False}, Pages)
                    Assert.Equal({"A2500", "B100", "/0"}, Ui.Commands())
                    Assert.Equal({0L, 5L, 9L}, Ui.Addresses())
                    Assert.Equal("wheel on", SMC_COMM.dsProgram.Tables("Program").Rows(2)(4))
